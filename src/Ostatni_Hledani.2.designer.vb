@@ -1,0 +1,56 @@
+Partial Class Ostatni_Hledani
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents InputBox101 As EasyElectro.InputBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents InputBox1 As EasyElectro.InputBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox103 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox102 As System.Windows.Forms.GroupBox
+    Friend WithEvents InputBox104 As EasyElectro.InputBox
+    Friend WithEvents InputBox103 As EasyElectro.InputBox
+    Friend WithEvents Panel102 As System.Windows.Forms.Panel
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents GeneralIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents Line1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents ModulIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents List1 As System.Windows.Forms.ListView
+    Friend WithEvents List101 As System.Windows.Forms.ListView
+    Friend WithEvents List2 As System.Windows.Forms.ListBox
+    Friend WithEvents List102 As System.Windows.Forms.ListBox
+    Friend WithEvents Progress1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents InputBox2 As EasyElectro.InputBox
+    Friend WithEvents Stop1 As System.Windows.Forms.Button
+    Friend WithEvents Stop101 As System.Windows.Forms.Button
+    Friend WithEvents Progress101 As System.Windows.Forms.ProgressBar
+    Friend WithEvents InputBox105 As EasyElectro.InputBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents InputBox3 As EasyElectro.InputBox
+    Friend WithEvents InputBox5 As EasyElectro.InputBox
+    Friend WithEvents InputBox4 As EasyElectro.InputBox
+    Friend WithEvents GroupBox104 As System.Windows.Forms.GroupBox
+    Friend WithEvents InputBox108 As EasyElectro.InputBox
+    Friend WithEvents InputBox107 As EasyElectro.InputBox
+    Friend WithEvents InputBox106 As EasyElectro.InputBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents List3 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents List103 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+End Class

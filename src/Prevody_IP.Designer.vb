@@ -1,0 +1,277 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Prevody_IP
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.InputBox4 = New EasyElectro.InputBox
+        Me.InputBox3 = New EasyElectro.InputBox
+        Me.InputBox2 = New EasyElectro.InputBox
+        Me.InputBox1 = New EasyElectro.InputBox
+        Me.TabPage1 = New System.Windows.Forms.TabPage
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox
+        Me.TextBox1 = New System.Windows.Forms.TextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Panel2 = New System.Windows.Forms.Panel
+        Me.PrintDialog1 = New System.Windows.Forms.PrintDialog
+        Me.Line1 = New System.Windows.Forms.PictureBox
+        Me.ModulIcon = New System.Windows.Forms.PictureBox
+        Me.GeneralIcon = New System.Windows.Forms.PictureBox
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument
+        Me.TabControl1 = New System.Windows.Forms.TabControl
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.GroupBox2.SuspendLayout()
+        Me.TabPage1.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
+        CType(Me.Line1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ModulIcon, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GeneralIcon, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabControl1.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox2.Controls.Add(Me.InputBox4)
+        Me.GroupBox2.Controls.Add(Me.InputBox3)
+        Me.GroupBox2.Controls.Add(Me.InputBox2)
+        Me.GroupBox2.Controls.Add(Me.InputBox1)
+        Me.GroupBox2.Location = New System.Drawing.Point(6, 6)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(621, 140)
+        Me.GroupBox2.TabIndex = 1
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "Zadání"
+        '
+        'InputBox4
+        '
+        Me.InputBox4.BackColor = System.Drawing.Color.Transparent
+        Me.InputBox4.Location = New System.Drawing.Point(24, 100)
+        Me.InputBox4.Name = "InputBox4"
+        Me.InputBox4.Size = New System.Drawing.Size(423, 21)
+        Me.InputBox4.TabIndex = 3
+        Me.InputBox4.Visible_Jednotka = False
+        Me.InputBox4.Visible_PopisVyber = True
+        Me.InputBox4.Visible_TextBox = False
+        '
+        'InputBox3
+        '
+        Me.InputBox3.BackColor = System.Drawing.Color.Transparent
+        Me.InputBox3.Location = New System.Drawing.Point(24, 73)
+        Me.InputBox3.Name = "InputBox3"
+        Me.InputBox3.Size = New System.Drawing.Size(423, 21)
+        Me.InputBox3.TabIndex = 2
+        Me.InputBox3.Visible_Jednotka = False
+        Me.InputBox3.Visible_PopisVyber = True
+        Me.InputBox3.Visible_TextBox = False
+        '
+        'InputBox2
+        '
+        Me.InputBox2.BackColor = System.Drawing.Color.Transparent
+        Me.InputBox2.Location = New System.Drawing.Point(24, 46)
+        Me.InputBox2.Name = "InputBox2"
+        Me.InputBox2.Size = New System.Drawing.Size(423, 21)
+        Me.InputBox2.TabIndex = 1
+        Me.InputBox2.Visible_Jednotka = False
+        Me.InputBox2.Visible_PopisVyber = True
+        Me.InputBox2.Visible_TextBox = False
+        '
+        'InputBox1
+        '
+        Me.InputBox1.BackColor = System.Drawing.Color.Transparent
+        Me.InputBox1.Location = New System.Drawing.Point(24, 19)
+        Me.InputBox1.Name = "InputBox1"
+        Me.InputBox1.Size = New System.Drawing.Size(423, 21)
+        Me.InputBox1.TabIndex = 0
+        Me.InputBox1.Visible_Jednotka = False
+        Me.InputBox1.Visible_PopisVyber = True
+        Me.InputBox1.Visible_TextBox = False
+        '
+        'TabPage1
+        '
+        Me.TabPage1.AutoScroll = True
+        Me.TabPage1.BackColor = System.Drawing.Color.White
+        Me.TabPage1.Controls.Add(Me.GroupBox3)
+        Me.TabPage1.Controls.Add(Me.GroupBox2)
+        Me.TabPage1.Controls.Add(Me.Panel2)
+        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage1.Size = New System.Drawing.Size(633, 397)
+        Me.TabPage1.TabIndex = 1
+        Me.TabPage1.Text = "Plechy M"
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox3.Controls.Add(Me.TextBox1)
+        Me.GroupBox3.Controls.Add(Me.Label2)
+        Me.GroupBox3.Location = New System.Drawing.Point(6, 152)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(621, 227)
+        Me.GroupBox3.TabIndex = 3
+        Me.GroupBox3.TabStop = False
+        Me.GroupBox3.Text = "Výsledek"
+        '
+        'TextBox1
+        '
+        Me.TextBox1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TextBox1.BackColor = System.Drawing.Color.White
+        Me.TextBox1.Location = New System.Drawing.Point(26, 46)
+        Me.TextBox1.Multiline = True
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.ReadOnly = True
+        Me.TextBox1.Size = New System.Drawing.Size(573, 166)
+        Me.TextBox1.TabIndex = 4
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label2.Location = New System.Drawing.Point(24, 19)
+        Me.Label2.MaximumSize = New System.Drawing.Size(360, 0)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(40, 15)
+        Me.Label2.TabIndex = 3
+        Me.Label2.Text = "IP 00"
+        '
+        'Panel2
+        '
+        Me.Panel2.Location = New System.Drawing.Point(6, 6)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(406, 386)
+        Me.Panel2.TabIndex = 11
+        '
+        'PrintDialog1
+        '
+        Me.PrintDialog1.UseEXDialog = True
+        '
+        'Line1
+        '
+        Me.Line1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Line1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Line1.Location = New System.Drawing.Point(46, 40)
+        Me.Line1.Name = "Line1"
+        Me.Line1.Size = New System.Drawing.Size(564, 1)
+        Me.Line1.TabIndex = 3
+        Me.Line1.TabStop = False
+        '
+        'ModulIcon
+        '
+        Me.ModulIcon.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ModulIcon.Location = New System.Drawing.Point(6, 5)
+        Me.ModulIcon.Name = "ModulIcon"
+        Me.ModulIcon.Size = New System.Drawing.Size(40, 40)
+        Me.ModulIcon.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.ModulIcon.TabIndex = 2
+        Me.ModulIcon.TabStop = False
+        '
+        'GeneralIcon
+        '
+        Me.GeneralIcon.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GeneralIcon.Location = New System.Drawing.Point(614, 1)
+        Me.GeneralIcon.Name = "GeneralIcon"
+        Me.GeneralIcon.Size = New System.Drawing.Size(48, 48)
+        Me.GeneralIcon.TabIndex = 1
+        Me.GeneralIcon.TabStop = False
+        '
+        'TabControl1
+        '
+        Me.TabControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabControl1.Location = New System.Drawing.Point(12, 65)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(641, 423)
+        Me.TabControl1.TabIndex = 9
+        '
+        'Panel1
+        '
+        Me.Panel1.BackColor = System.Drawing.Color.White
+        Me.Panel1.Controls.Add(Me.Line1)
+        Me.Panel1.Controls.Add(Me.ModulIcon)
+        Me.Panel1.Controls.Add(Me.GeneralIcon)
+        Me.Panel1.Controls.Add(Me.Label1)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel1.Location = New System.Drawing.Point(0, 0)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(665, 50)
+        Me.Panel1.TabIndex = 10
+        '
+        'Label1
+        '
+        Me.Label1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label1.Font = New System.Drawing.Font("Tahoma", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label1.Location = New System.Drawing.Point(50, 11)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(558, 25)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Label1"
+        '
+        'Prevody_IP
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(665, 493)
+        Me.Controls.Add(Me.TabControl1)
+        Me.Controls.Add(Me.Panel1)
+        Me.Name = "Prevody_IP"
+        Me.Text = "Prevody_IP"
+        Me.GroupBox2.ResumeLayout(False)
+        Me.TabPage1.ResumeLayout(False)
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
+        CType(Me.Line1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ModulIcon, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GeneralIcon, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabControl1.ResumeLayout(False)
+        Me.Panel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents InputBox1 As EasyElectro.InputBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents Line1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ModulIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents GeneralIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents InputBox4 As EasyElectro.InputBox
+    Friend WithEvents InputBox3 As EasyElectro.InputBox
+    Friend WithEvents InputBox2 As EasyElectro.InputBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+End Class

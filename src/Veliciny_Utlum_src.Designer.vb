@@ -1,0 +1,315 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Veliciny_Utlum
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Line1 = New System.Windows.Forms.PictureBox
+        Me.ModulIcon = New System.Windows.Forms.PictureBox
+        Me.GeneralIcon = New System.Windows.Forms.PictureBox
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox
+        Me.TabPage1 = New System.Windows.Forms.TabPage
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox
+        Me.InputBox4 = New EasyElectro.InputBox
+        Me.InputBox3 = New EasyElectro.InputBox
+        Me.InputBox2 = New EasyElectro.InputBox
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.InputBox1 = New EasyElectro.InputBox
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.CheckBox4 = New System.Windows.Forms.CheckBox
+        Me.CheckBox3 = New System.Windows.Forms.CheckBox
+        Me.CheckBox2 = New System.Windows.Forms.CheckBox
+        Me.Panel2 = New System.Windows.Forms.Panel
+        Me.PrintDialog1 = New System.Windows.Forms.PrintDialog
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument
+        Me.TabControl1 = New System.Windows.Forms.TabControl
+        CType(Me.Line1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ModulIcon, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GeneralIcon, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabPage1.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.TabControl1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Line1
+        '
+        Me.Line1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Line1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Line1.Location = New System.Drawing.Point(46, 40)
+        Me.Line1.Name = "Line1"
+        Me.Line1.Size = New System.Drawing.Size(564, 1)
+        Me.Line1.TabIndex = 3
+        Me.Line1.TabStop = False
+        '
+        'ModulIcon
+        '
+        Me.ModulIcon.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ModulIcon.Location = New System.Drawing.Point(6, 5)
+        Me.ModulIcon.Name = "ModulIcon"
+        Me.ModulIcon.Size = New System.Drawing.Size(40, 40)
+        Me.ModulIcon.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.ModulIcon.TabIndex = 2
+        Me.ModulIcon.TabStop = False
+        '
+        'GeneralIcon
+        '
+        Me.GeneralIcon.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GeneralIcon.Location = New System.Drawing.Point(614, 1)
+        Me.GeneralIcon.Name = "GeneralIcon"
+        Me.GeneralIcon.Size = New System.Drawing.Size(48, 48)
+        Me.GeneralIcon.TabIndex = 1
+        Me.GeneralIcon.TabStop = False
+        '
+        'CheckBox1
+        '
+        Me.CheckBox1.AutoSize = True
+        Me.CheckBox1.Location = New System.Drawing.Point(24, 20)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(81, 17)
+        Me.CheckBox1.TabIndex = 2
+        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.UseVisualStyleBackColor = True
+        '
+        'TabPage1
+        '
+        Me.TabPage1.AutoScroll = True
+        Me.TabPage1.BackColor = System.Drawing.Color.White
+        Me.TabPage1.Controls.Add(Me.GroupBox3)
+        Me.TabPage1.Controls.Add(Me.GroupBox2)
+        Me.TabPage1.Controls.Add(Me.GroupBox1)
+        Me.TabPage1.Controls.Add(Me.Panel2)
+        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage1.Size = New System.Drawing.Size(633, 374)
+        Me.TabPage1.TabIndex = 1
+        Me.TabPage1.Text = "Plechy M"
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox3.Controls.Add(Me.InputBox4)
+        Me.GroupBox3.Controls.Add(Me.InputBox3)
+        Me.GroupBox3.Controls.Add(Me.InputBox2)
+        Me.GroupBox3.Location = New System.Drawing.Point(6, 146)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(621, 111)
+        Me.GroupBox3.TabIndex = 2
+        Me.GroupBox3.TabStop = False
+        Me.GroupBox3.Text = "Výsledek"
+        '
+        'InputBox4
+        '
+        Me.InputBox4.BackColor = System.Drawing.Color.Transparent
+        Me.InputBox4.Location = New System.Drawing.Point(24, 73)
+        Me.InputBox4.Name = "InputBox4"
+        Me.InputBox4.Size = New System.Drawing.Size(405, 21)
+        Me.InputBox4.TabIndex = 2
+        Me.InputBox4.TabStop = False
+        Me.InputBox4.Visible_TextBox = False
+        Me.InputBox4.Visible_Vysledek = True
+        '
+        'InputBox3
+        '
+        Me.InputBox3.BackColor = System.Drawing.Color.Transparent
+        Me.InputBox3.Location = New System.Drawing.Point(24, 46)
+        Me.InputBox3.Name = "InputBox3"
+        Me.InputBox3.Size = New System.Drawing.Size(405, 21)
+        Me.InputBox3.TabIndex = 1
+        Me.InputBox3.TabStop = False
+        Me.InputBox3.Visible_TextBox = False
+        Me.InputBox3.Visible_Vysledek = True
+        '
+        'InputBox2
+        '
+        Me.InputBox2.BackColor = System.Drawing.Color.Transparent
+        Me.InputBox2.Location = New System.Drawing.Point(24, 19)
+        Me.InputBox2.Name = "InputBox2"
+        Me.InputBox2.Size = New System.Drawing.Size(405, 21)
+        Me.InputBox2.TabIndex = 0
+        Me.InputBox2.TabStop = False
+        Me.InputBox2.Visible_TextBox = False
+        Me.InputBox2.Visible_Vysledek = True
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox2.Controls.Add(Me.InputBox1)
+        Me.GroupBox2.Location = New System.Drawing.Point(6, 84)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(621, 56)
+        Me.GroupBox2.TabIndex = 1
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "Zadání"
+        '
+        'InputBox1
+        '
+        Me.InputBox1.BackColor = System.Drawing.Color.Transparent
+        Me.InputBox1.Location = New System.Drawing.Point(24, 19)
+        Me.InputBox1.Name = "InputBox1"
+        Me.InputBox1.NegativeNumber = True
+        Me.InputBox1.Size = New System.Drawing.Size(423, 21)
+        Me.InputBox1.TabIndex = 0
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox1.Controls.Add(Me.CheckBox4)
+        Me.GroupBox1.Controls.Add(Me.CheckBox3)
+        Me.GroupBox1.Controls.Add(Me.CheckBox2)
+        Me.GroupBox1.Controls.Add(Me.CheckBox1)
+        Me.GroupBox1.Location = New System.Drawing.Point(6, 6)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(621, 72)
+        Me.GroupBox1.TabIndex = 0
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Neznámá hodnota"
+        '
+        'CheckBox4
+        '
+        Me.CheckBox4.AutoSize = True
+        Me.CheckBox4.Location = New System.Drawing.Point(208, 44)
+        Me.CheckBox4.Name = "CheckBox4"
+        Me.CheckBox4.Size = New System.Drawing.Size(81, 17)
+        Me.CheckBox4.TabIndex = 5
+        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.UseVisualStyleBackColor = True
+        '
+        'CheckBox3
+        '
+        Me.CheckBox3.AutoSize = True
+        Me.CheckBox3.Location = New System.Drawing.Point(208, 20)
+        Me.CheckBox3.Name = "CheckBox3"
+        Me.CheckBox3.Size = New System.Drawing.Size(81, 17)
+        Me.CheckBox3.TabIndex = 4
+        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.UseVisualStyleBackColor = True
+        '
+        'CheckBox2
+        '
+        Me.CheckBox2.AutoSize = True
+        Me.CheckBox2.Location = New System.Drawing.Point(24, 44)
+        Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.Size = New System.Drawing.Size(81, 17)
+        Me.CheckBox2.TabIndex = 3
+        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.UseVisualStyleBackColor = True
+        '
+        'Panel2
+        '
+        Me.Panel2.Location = New System.Drawing.Point(6, 6)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(442, 263)
+        Me.Panel2.TabIndex = 3
+        '
+        'PrintDialog1
+        '
+        Me.PrintDialog1.UseEXDialog = True
+        '
+        'Panel1
+        '
+        Me.Panel1.BackColor = System.Drawing.Color.White
+        Me.Panel1.Controls.Add(Me.Line1)
+        Me.Panel1.Controls.Add(Me.ModulIcon)
+        Me.Panel1.Controls.Add(Me.GeneralIcon)
+        Me.Panel1.Controls.Add(Me.Label1)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel1.Location = New System.Drawing.Point(0, 0)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(665, 50)
+        Me.Panel1.TabIndex = 12
+        '
+        'Label1
+        '
+        Me.Label1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label1.Font = New System.Drawing.Font("Tahoma", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label1.Location = New System.Drawing.Point(50, 11)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(558, 25)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Label1"
+        '
+        'PrintDocument1
+        '
+        '
+        'TabControl1
+        '
+        Me.TabControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabControl1.Location = New System.Drawing.Point(12, 65)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(641, 400)
+        Me.TabControl1.TabIndex = 11
+        '
+        'Veliciny_Utlum
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(665, 470)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.TabControl1)
+        Me.Name = "Veliciny_Utlum"
+        Me.Text = "Veliciny_Utlum"
+        CType(Me.Line1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ModulIcon, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GeneralIcon, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabPage1.ResumeLayout(False)
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.TabControl1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Line1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ModulIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents GeneralIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents InputBox4 As EasyElectro.InputBox
+    Friend WithEvents InputBox3 As EasyElectro.InputBox
+    Friend WithEvents InputBox2 As EasyElectro.InputBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents InputBox1 As EasyElectro.InputBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+End Class
