@@ -525,4 +525,86 @@ Partial Public Class Ostatni_Hledani
         End If
         StopHledani = 0
     End Sub
+
+    '* Sériová kombinace 5-rezistorů
+    Private Sub PetRezistorySerial(ByVal Tab As Byte, ByVal HledanyR As Double, _
+           ByVal MaxIndex As Integer, ByVal PresnostHledani As Byte, ByVal Jednotka As String)
+        Dim Path As String = Language & "/Veliciny_Razeni/" 'Jazyk
+        Dim R(4) As Double, VSR, Disp, RozdilVSR As Double
+        Dim SourceIndex1, SourceIndex2, SourceIndex3, SourceIndex4, SourceIndex5, k As Integer
+        Dim Prevod, PrevodR, JednPrevod As String
+        ' Tab 1 pracuje s List2, List3, Progress1, InputBox2 a Stop1, tab 2 s List102, List103,
+        ' Progress101, InputBox105 a Stop101, stejně jako CtyriRezistorySerial.
+        Dim Zdroj As ListBox = IIf(Tab = 1, List2, List102)
+        Dim Vysledky As ListView = IIf(Tab = 1, List3, List103)
+        Dim Prubeh As ProgressBar = IIf(Tab = 1, Progress1, Progress101)
+        Dim Procenta As InputBox = IIf(Tab = 1, InputBox2, InputBox105)
+        Dim Zastavit As Button = IIf(Tab = 1, Stop1, Stop101)
+        Zastavit.Enabled = True
+        For SourceIndex1 = 0 To MaxIndex
+            R(0) = Zdroj.Items(SourceIndex1)
+            For SourceIndex2 = SourceIndex1 To MaxIndex
+                R(1) = Zdroj.Items(SourceIndex2)
+                For SourceIndex3 = SourceIndex2 To MaxIndex
+                    R(2) = Zdroj.Items(SourceIndex3)
+                    For SourceIndex4 = SourceIndex3 To MaxIndex
+                        R(3) = Zdroj.Items(SourceIndex4)
+                        For SourceIndex5 = SourceIndex4 To MaxIndex
+                            R(4) = Zdroj.Items(SourceIndex5)
+                            Try
+                                Prubeh.Value += 1
+                            Catch ex As Exception
+
+                            End Try
+                            Procenta.Jednotka.Text = CStr(Math.Round(Prubeh.Value / (Prubeh.Maximum / 100))) & "%"
+                            If (Prubeh.Value Mod 10) <> 0 Then
+                                Application.DoEvents()
+                                If StopHledani = 1 Then
+                                    Zastavit.Enabled = False
+                                    Timer1.Enabled = False
+                                    Exit Sub
+                                End If
+                            End If
+
+                            VSR = R(0) + R(1) + R(2) + R(3) + R(4)
+                            If HledanyR = VSR Then
+                                Prevod = String.Empty
+                                ' Jednotlivé rezistory a nakonec jejich součet, každý převedený
+                                ' jako v CtyriRezistorySerial (4 = Ω, 5 = KΩ, jinak MΩ).
+                                For k = 0 To 5
+                                    If k < 5 Then Disp = R(k) Else Disp = VSR
+                                    PrevodR = Jednotka
+                                    PrevJednotek(Disp, PrevodR, 4, 6)
+                                    If PrevodR = 4 Then
+                                        JednPrevod = "Ω"
+                                    ElseIf PrevodR = 5 Then
+                                        JednPrevod = "KΩ"
+                                    Else
+                                        JednPrevod = "MΩ"
+                                    End If
+                                    If k = 0 Then
+                                        Prevod = CStr(Disp) & " " & JednPrevod
+                                    ElseIf k < 5 Then
+                                        Prevod = Prevod & "+" & CStr(Disp) & " " & JednPrevod
+                                    Else
+                                        Vysledky.Items.Add(Prevod)
+                                        Vysledky.Items(Vysledky.Items.Count - 1).SubItems.Add(Translate(Path & "Radio02", "Sériová kombinace"))
+                                        Vysledky.Items(Vysledky.Items.Count - 1).SubItems.Add(CStr(Disp) & " " & JednPrevod)
+                                    End If
+                                Next
+                                RozdilVSR = Math.Abs(Math.Round(((VSR / (HledanyR / 100)) - 100), 2))
+                                Vysledky.Items(Vysledky.Items.Count - 1).SubItems.Add(CStr(RozdilVSR) & " %")
+                                If RozdilVSR = 0 Then
+                                    Vysledky.Items(Vysledky.Items.Count - 1).BackColor = Color.LightGreen
+                                End If
+                            End If
+                        Next
+                    Next
+                Next
+            Next
+        Next
+        Zastavit.Enabled = False
+        StopHledani = 0
+    End Sub
+
 End Class

@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Prevody_BKRezistor
     Inherits System.Windows.Forms.Form
+
+    'Formulář přepisuje metodu Dispose, aby vyčistil seznam součástí.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Vyžadováno Návrhářem formulářů systému Windows
+    Private components As System.ComponentModel.IContainer
 
     'POZNÁMKA: Následující procedura je vyžadována Návrhářem formulářů systému Windows
     'Může být modifikován pomocí Návrháře formulářů systému Windows. 
@@ -1302,4 +1318,96 @@ Partial Class Prevody_BKRezistor
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents Line1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GeneralIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Button148 As System.Windows.Forms.Button
+    Friend WithEvents Button147 As System.Windows.Forms.Button
+    Friend WithEvents Button146 As System.Windows.Forms.Button
+    Friend WithEvents Button145 As System.Windows.Forms.Button
+    Friend WithEvents Button144 As System.Windows.Forms.Button
+    Friend WithEvents Button143 As System.Windows.Forms.Button
+    Friend WithEvents Button142 As System.Windows.Forms.Button
+    Friend WithEvents Button141 As System.Windows.Forms.Button
+    Friend WithEvents Button140 As System.Windows.Forms.Button
+    Friend WithEvents Button139 As System.Windows.Forms.Button
+    Friend WithEvents Button138 As System.Windows.Forms.Button
+    Friend WithEvents Button137 As System.Windows.Forms.Button
+    Friend WithEvents Button136 As System.Windows.Forms.Button
+    Friend WithEvents Button135 As System.Windows.Forms.Button
+    Friend WithEvents Button134 As System.Windows.Forms.Button
+    Friend WithEvents Button133 As System.Windows.Forms.Button
+    Friend WithEvents Button132 As System.Windows.Forms.Button
+    Friend WithEvents Button131 As System.Windows.Forms.Button
+    Friend WithEvents Button119 As System.Windows.Forms.Button
+    Friend WithEvents Button118 As System.Windows.Forms.Button
+    Friend WithEvents Button117 As System.Windows.Forms.Button
+    Friend WithEvents Button116 As System.Windows.Forms.Button
+    Friend WithEvents Button115 As System.Windows.Forms.Button
+    Friend WithEvents Button114 As System.Windows.Forms.Button
+    Friend WithEvents Button120 As System.Windows.Forms.Button
+    Friend WithEvents Button113 As System.Windows.Forms.Button
+    Friend WithEvents Button112 As System.Windows.Forms.Button
+    Friend WithEvents Button111 As System.Windows.Forms.Button
+    Friend WithEvents Button110 As System.Windows.Forms.Button
+    Friend WithEvents Button109 As System.Windows.Forms.Button
+    Friend WithEvents Button108 As System.Windows.Forms.Button
+    Friend WithEvents Button107 As System.Windows.Forms.Button
+    Friend WithEvents Button106 As System.Windows.Forms.Button
+    Friend WithEvents Button105 As System.Windows.Forms.Button
+    Friend WithEvents Button104 As System.Windows.Forms.Button
+    Friend WithEvents Button103 As System.Windows.Forms.Button
+    Friend WithEvents Button102 As System.Windows.Forms.Button
+    Friend WithEvents Button101 As System.Windows.Forms.Button
+    Friend WithEvents Panel102 As System.Windows.Forms.Panel
+    Friend WithEvents Button47 As System.Windows.Forms.Button
+    Friend WithEvents Button46 As System.Windows.Forms.Button
+    Friend WithEvents Button45 As System.Windows.Forms.Button
+    Friend WithEvents Button44 As System.Windows.Forms.Button
+    Friend WithEvents Button43 As System.Windows.Forms.Button
+    Friend WithEvents Button42 As System.Windows.Forms.Button
+    Friend WithEvents Button41 As System.Windows.Forms.Button
+    Friend WithEvents Button40 As System.Windows.Forms.Button
+    Friend WithEvents Button39 As System.Windows.Forms.Button
+    Friend WithEvents Button38 As System.Windows.Forms.Button
+    Friend WithEvents Button37 As System.Windows.Forms.Button
+    Friend WithEvents Button36 As System.Windows.Forms.Button
+    Friend WithEvents Button35 As System.Windows.Forms.Button
+    Friend WithEvents Button34 As System.Windows.Forms.Button
+    Friend WithEvents Button33 As System.Windows.Forms.Button
+    Friend WithEvents Button32 As System.Windows.Forms.Button
+    Friend WithEvents Button31 As System.Windows.Forms.Button
+    Friend WithEvents Button30 As System.Windows.Forms.Button
+    Friend WithEvents Button29 As System.Windows.Forms.Button
+    Friend WithEvents Button28 As System.Windows.Forms.Button
+    Friend WithEvents Button27 As System.Windows.Forms.Button
+    Friend WithEvents Button26 As System.Windows.Forms.Button
+    Friend WithEvents Button25 As System.Windows.Forms.Button
+    Friend WithEvents Button24 As System.Windows.Forms.Button
+    Friend WithEvents Button23 As System.Windows.Forms.Button
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents Button21 As System.Windows.Forms.Button
+    Friend WithEvents Button19 As System.Windows.Forms.Button
+    Friend WithEvents Button18 As System.Windows.Forms.Button
+    Friend WithEvents Button17 As System.Windows.Forms.Button
+    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents Button20 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
 End Class

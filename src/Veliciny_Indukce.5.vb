@@ -514,4 +514,68 @@ Partial Public Class Veliciny_Indukce
         End If
     End Sub
 
+    ''' <summary>
+    ''' Vnější průměr izolovaného vodiče v mm podle holého průměru a typu izolace na zvolené záložce:
+    ''' nastaví IzolVodic1 (TabPage1) nebo IzolVodic101 (TabPage2), 0 když vodič v tabulce není.
+    ''' </summary>
+    Private Sub Vodic_izolace()
+        'holý průměr; lak; lak+hedvábí; 2x hedvábí; bavlna; 2x bavlna (0 = nevyrábí se)
+        Dim Vodice(,) As Double = { _
+            {0.05, 0.065, 0.1, 0.13, 0, 0}, _
+            {0.06, 0.075, 0.11, 0.14, 0, 0}, _
+            {0.07, 0.085, 0.12, 0.15, 0, 0}, _
+            {0.08, 0.095, 0.13, 0.16, 0, 0}, _
+            {0.09, 0.105, 0.14, 0.17, 0, 0}, _
+            {0.1, 0.12, 0.16, 0.18, 0, 0}, _
+            {0.12, 0.14, 0.18, 0.2, 0, 0}, _
+            {0.15, 0.17, 0.21, 0.23, 0, 0}, _
+            {0.18, 0.205, 0.245, 0.26, 0, 0}, _
+            {0.2, 0.225, 0.265, 0.28, 0.3, 0}, _
+            {0.22, 0.245, 0.285, 0.3, 0.32, 0}, _
+            {0.25, 0.28, 0.32, 0.33, 0.35, 0.45}, _
+            {0.28, 0.31, 0.35, 0.36, 0.38, 0.48}, _
+            {0.3, 0.335, 0.375, 0.38, 0.4, 0.5}, _
+            {0.35, 0.385, 0.425, 0.43, 0.45, 0.55}, _
+            {0.4, 0.44, 0.48, 0.48, 0.5, 0.6}, _
+            {0.45, 0.49, 0.53, 0.53, 0.55, 0.65}, _
+            {0.5, 0.545, 0.585, 0.58, 0.6, 0.7}, _
+            {0.55, 0.6, 0.64, 0.63, 0.65, 0.75}, _
+            {0.6, 0.65, 0.69, 0.68, 0.72, 0.82}, _
+            {0.65, 0.7, 0.74, 0.73, 0.77, 0.87}, _
+            {0.7, 0.75, 0.79, 0.78, 0.82, 0.92}, _
+            {0.75, 0.805, 0.845, 0.83, 0.87, 0.97}, _
+            {0.8, 0.855, 0.895, 0.88, 0.92, 1.02}, _
+            {0.85, 0.905, 0.945, 0.93, 0.97, 1.07}, _
+            {0.9, 0.96, 1, 0.98, 1.02, 1.12}, _
+            {0.95, 1.01, 1.05, 1.03, 1.07, 1.17}, _
+            {1, 1.07, 1.11, 1.08, 1.14, 1.26}, _
+            {1.1, 1.17, 1.21, 1.18, 1.24, 1.36}, _
+            {1.2, 1.27, 1.31, 1.28, 1.34, 1.46}, _
+            {1.3, 1.37, 1.41, 1.38, 1.44, 1.56}, _
+            {1.4, 1.47, 1.51, 1.48, 1.54, 1.66}, _
+            {1.5, 1.58, 1.62, 1.58, 1.64, 1.76}, _
+            {1.6, 1.68, 1.72, 1.68, 1.76, 1.9}, _
+            {1.8, 1.88, 1.92, 1.88, 1.96, 2.1}, _
+            {2, 2.08, 2.12, 2.08, 2.16, 2.3}}
+        Dim Prumer As Double, Izolace As Integer, Vysledek As Double
+        If TabControl1.SelectedTab.Name = "TabPage1" Then
+            Prumer = PrumerVodice1
+            Izolace = InputBox3.PopisVyber.SelectedIndex
+        Else
+            Prumer = PrumerVodice101
+            Izolace = InputBox103.PopisVyber.SelectedIndex
+        End If
+        For i As Integer = 0 To Vodice.GetUpperBound(0)
+            If Math.Abs(Vodice(i, 0) - Prumer) < 0.0001 And Izolace >= 0 And Izolace <= 4 Then
+                Vysledek = Vodice(i, Izolace + 1)
+                Exit For
+            End If
+        Next
+        If TabControl1.SelectedTab.Name = "TabPage1" Then
+            IzolVodic1 = Vysledek
+        Else
+            IzolVodic101 = Vysledek
+        End If
+    End Sub
+
 End Class

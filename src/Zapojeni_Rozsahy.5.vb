@@ -4,6 +4,7 @@ Imports System.Drawing.Printing
 Partial Public Class Zapojeni_Rozsahy
     Inherits System.Windows.Forms.Form
 
+    Private bc As Integer
 
 #Region "Print"
     ''' <summary>

@@ -1,0 +1,7 @@
+Public Class Ostatni
+
+    Private Sub Modul_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ModulIcon.Image = MDIEasyElectro.ModulIcon.Images(49)
+    End Sub
+
+End Class

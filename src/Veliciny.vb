@@ -1,0 +1,7 @@
+Public Class Veliciny
+
+    Private Sub Modul_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ModulIcon.Image = MDIEasyElectro.ModulIcon.Images(23)
+    End Sub
+
+End Class

@@ -1,0 +1,7 @@
+Public Class Veliciny_Stridave
+
+    Private Sub Modul_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ModulIcon.Image = MDIEasyElectro.ModulIcon.Images(31)
+    End Sub
+
+End Class
