@@ -1,0 +1,54 @@
+Imports System.Reflection
+
+''' <summary>
+''' Spouští hlavní okno tak, jak ho spouští aplikace, a zavírá modální dialogy (MessageBox,
+''' Omezeni, Aktivace ...), které by jinak test zastavily; jejich texty si pamatuje.
+''' </summary>
+Module Pomocnik
+
+    Public Dialogy As New List(Of String)
+    Private Odpoved As DialogResult = DialogResult.OK
+    Private Obsluha As Action(Of Form)
+    Private WithEvents Hodiny As New Timer With {.Interval = 150}
+
+    Public Function Hlavni() As MDIEasyElectro
+        Dim f As MDIEasyElectro = EasyElectro.My.MyProject.Forms.MDIEasyElectro
+        If Not f.Visible Then
+            Odpovidat(DialogResult.OK)
+            f.Show()
+            Application.DoEvents()
+        End If
+        Return f
+    End Function
+
+    ''' <summary>Každý další modální dialog dostane Vysledek; Akce s ním smí předtím pracovat.</summary>
+    Public Sub Odpovidat(ByVal Vysledek As DialogResult, Optional ByVal Akce As Action(Of Form) = Nothing)
+        Odpoved = Vysledek
+        Obsluha = Akce
+        Dialogy.Clear()
+        Hodiny.Start()
+    End Sub
+
+    Private Sub Hodiny_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Hodiny.Tick
+        Dim Formy As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
+        For Each f As Form In Formy
+            If f.Modal And f.Visible Then
+                Dim Pole As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Dialogy.Add(f.Name & "|" & f.Text & "|" & If(Pole Is Nothing, "", CStr(Pole.GetValue(f))))
+                If Obsluha IsNot Nothing Then Obsluha(f)
+                If f.Visible Then f.DialogResult = Odpoved
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Otevře stránku kliknutím na uzel stromu, jako to dělá uživatel.</summary>
+    Public Function Otevri(ByVal Uzel As String) As Form
+        Dim m As MDIEasyElectro = Hlavni()
+        Dim n As TreeNode = m.TreeView1.Nodes.Find(Uzel, True)(0)
+        m.TreeView1.SelectedNode = Nothing
+        m.TreeView1.SelectedNode = n
+        Application.DoEvents()
+        Return m.ActiveMdiChild
+    End Function
+
+End Module
