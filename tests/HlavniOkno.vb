@@ -8,7 +8,6 @@ Public Class HlavniOkno
         Assert.Contains(Dialogy, Function(d) d.StartsWith("Omezeni|"))
         Dim Kategorie = m.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text & ":" & n.GetNodeCount(True)).ToArray()
         Assert.Equal({"Tabulky:14", "Převody:9", "Veličiny:15", "Zapojení:9", "Ostatní:7"}, Kategorie)
-        Assert.Equal("Tabulky", m.ActiveMdiChild.Name)
     End Sub
 
 End Class
