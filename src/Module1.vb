@@ -21,7 +21,9 @@ Module Module1
     Public PI As Double = 3.14159265358979
     Public UbytekDiody = 0.8
     Public Delay As Integer = 300
-    Public Declare Function GetTickCount Lib "kernel32" () As Integer
+    Public Function GetTickCount() As Integer
+        Return Environment.TickCount
+    End Function
     Public t30 As Integer
     Public tp As Integer = 30
     Public Kill As Byte

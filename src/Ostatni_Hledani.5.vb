@@ -539,4 +539,21 @@ Partial Public Class Ostatni_Hledani
     End Function
 #End Region
 
+    'Tlačítko Storno ukončí běžící hledání; smyčky hledání skončí na StopHledani = 1 a výsledky ponechají
+    Private Sub Stop1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Stop1.Click, Stop101.Click
+        StopHledani = 1
+    End Sub
+
+    'Zbývající čas hledání odhadnutý z dosavadní rychlosti postupu
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Dim Prubeh As ProgressBar = IIf(Stop1.Enabled, Progress1, Progress101)
+        Dim Cas As InputBox = IIf(Stop1.Enabled, InputBox2, InputBox105)
+        If Prubeh.Value = 0 Then Exit Sub
+        Dim Zbyva As Integer = CInt((GetTickCount() - TimeStart) / 1000 * (Prubeh.Maximum - Prubeh.Value) / Prubeh.Value)
+        Dim Den, Hodina, Minuta, Sekunda As Integer
+        PrevTime(Zbyva, Den, Hodina, Minuta, Sekunda)
+        Cas.Popis.Text = Translate(Language & "/Ostatni_Hledani/Text01", "Zbývající čas") & ": " _
+        & IIf(Den > 0, Den & " d ", "") & Hodina & " h " & Minuta & " min " & Sekunda & " s"
+    End Sub
+
 End Class

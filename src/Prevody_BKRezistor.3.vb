@@ -10,7 +10,9 @@ Partial Public Class Prevody_BKRezistor
 
     Dim pageWidth, pageHeight As Integer
     Dim X1, X2, Y As Integer
-    Dim tableFont, headerFont, itemFont As Font
+    Dim tableFont As New Font("Tahoma", VeliskostFontNadpis, FontStyle.Bold)
+    Dim headerFont As New Font("Arial", 10, FontStyle.Bold Or FontStyle.Underline)
+    Dim itemFont As New Font("Arial", 10)
     Dim itm As Integer
     Dim j As Integer
 
@@ -25,7 +27,36 @@ Partial Public Class Prevody_BKRezistor
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
 
-    Private Sub Modul_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Sub TiskNahled()
+        Dim PrintPreviewDialog1 As New PrintPreviewDialog
+        Try
+            PrintPreviewDialog1.UseAntiAlias = True
+            PrintPreviewDialog1.Document = PrintDocument1
+            PrintPreviewDialog1.WindowState = FormWindowState.Maximized
+            PrintPreviewDialog1.ShowDialog()
+        Catch
+            StandardChyba()
+        Finally
+            PrintPreviewDialog1.Dispose()
+        End Try
+    End Sub
+    Sub Tisk()
+        Try
+            PrintDocument1.Print()
+        Catch
+            StandardChyba()
+        End Try
+    End Sub
+    Sub TiskMenu()
+        Try
+            PrintDialog1.Document = PrintDocument1
+            If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then PrintDocument1.Print()
+        Catch
+            StandardChyba()
+        End Try
+    End Sub
+
+    Private Sub Modul_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ModulIcon.Image = MDIEasyElectro.ModulIcon.Images(20)
 
         ' InputBox2 and InputBox102 leave Jednotka hidden. The print lines for them likewise leave
@@ -64,7 +95,7 @@ Partial Public Class Prevody_BKRezistor
         End If
     End Sub
 
-    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         PrintDocument1.DocumentName = AppProductName & " - " & Label1.Text
         ' Margins are written into DefaultPageSettings first, because the printable width and
         ' height below are derived from them.
@@ -99,7 +130,7 @@ Partial Public Class Prevody_BKRezistor
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As _
-    System.Drawing.Printing.PrintPageEventArgs)
+    System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim MarginBounds As Rectangle = e.MarginBounds
         j += 1
         Dim R As Rectangle
@@ -543,194 +574,194 @@ Partial Public Class Prevody_BKRezistor
         Paty()
     End Sub
 
-    Private Sub Button101_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button101_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button101.Click
         Fill101 = Cerna
         p101 = 0
         Prvni()
     End Sub
 
-    Private Sub Button102_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button102_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button102.Click
         Fill101 = Hneda
         p101 = 1
         Prvni()
     End Sub
-    Private Sub Button103_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button103_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button103.Click
         Fill101 = Cervena
         p101 = 2
         Prvni()
     End Sub
-    Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button104.Click
         Fill101 = Oranzova
         p101 = 3
         Prvni()
     End Sub
-    Private Sub Button105_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button105_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button105.Click
         Fill101 = Zluta
         p101 = 4
         Prvni()
     End Sub
-    Private Sub Button106_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button106_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button106.Click
         Fill101 = Zelena
         p101 = 5
         Prvni()
     End Sub
-    Private Sub Button107_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button107_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button107.Click
         Fill101 = Modra
         p101 = 6
         Prvni()
     End Sub
-    Private Sub Button108_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button108_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button108.Click
         Fill101 = Fialova
         p101 = 7
         Prvni()
     End Sub
-    Private Sub Button109_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button109_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button109.Click
         Fill101 = Seda
         p101 = 8
         Prvni()
     End Sub
-    Private Sub Button110_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button110_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button110.Click
         Fill101 = Bila
         p101 = 9
         Prvni()
     End Sub
-    Private Sub Button111_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button111_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button111.Click
         Fill102 = Cerna
         p102 = 0
         Druhy()
     End Sub
-    Private Sub Button112_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button112_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button112.Click
         Fill102 = Hneda
         p102 = 1
         Druhy()
     End Sub
-    Private Sub Button113_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button113_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button113.Click
         Fill102 = Cervena
         p102 = 2
         Druhy()
     End Sub
-    Private Sub Button114_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button114_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button114.Click
         Fill102 = Oranzova
         p102 = 3
         Druhy()
     End Sub
-    Private Sub Button115_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button115_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button115.Click
         Fill102 = Zluta
         p102 = 4
         Druhy()
     End Sub
-    Private Sub Button116_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button116_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button116.Click
         Fill102 = Zelena
         p102 = 5
         Druhy()
     End Sub
-    Private Sub Button117_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button117_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button117.Click
         Fill102 = Modra
         p102 = 6
         Druhy()
     End Sub
-    Private Sub Button118_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button118_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button118.Click
         Fill102 = Fialova
         p102 = 7
         Druhy()
     End Sub
-    Private Sub Button119_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button119_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button119.Click
         Fill102 = Seda
         p102 = 8
         Druhy()
     End Sub
-    Private Sub Button120_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button120_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button120.Click
         Fill102 = Bila
         p102 = 9
         Druhy()
     End Sub
-    Private Sub Button131_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button131_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button131.Click
         Fill104 = Cerna
         p104 = 1
         Ctvrty()
     End Sub
-    Private Sub Button132_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button132_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button132.Click
         Fill104 = Hneda
         p104 = 10
         Ctvrty()
     End Sub
-    Private Sub Button133_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button133_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button133.Click
         Fill104 = Cervena
         p104 = 100
         Ctvrty()
     End Sub
-    Private Sub Button134_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button134_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button134.Click
         Fill104 = Oranzova
         p104 = 1000
         Ctvrty()
     End Sub
-    Private Sub Button135_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button135_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button135.Click
         Fill104 = Zluta
         p104 = 10000
         Ctvrty()
     End Sub
-    Private Sub Button136_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button136_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button136.Click
         Fill104 = Zelena
         p104 = 100000
         Ctvrty()
     End Sub
-    Private Sub Button137_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button137_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button137.Click
         Fill104 = Modra
         p104 = 1000000
         Ctvrty()
     End Sub
-    Private Sub Button138_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button138_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button138.Click
         Fill104 = Fialova
         p104 = 10000000
         Ctvrty()
     End Sub
-    Private Sub Button139_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button139_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button139.Click
         Fill104 = Zlata
         p104 = 0.1
         Ctvrty()
     End Sub
-    Private Sub Button140_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button140_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button140.Click
         Fill104 = Stribrna
         p104 = 0.01
         Ctvrty()
     End Sub
-    Private Sub Button141_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button141_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button141.Click
         Fill105 = Hneda
         p105 = 1
         pp105 = "F ±1%"
         Paty()
     End Sub
-    Private Sub Button142_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button142_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button142.Click
         Fill105 = Cervena
         p105 = 2
         pp105 = "G ±2%"
         Paty()
     End Sub
-    Private Sub Button143_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button143_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button143.Click
         Fill105 = Zelena
         p105 = 0.5
         pp105 = "D ±0,5%"
         Paty()
     End Sub
-    Private Sub Button144_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button144_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button144.Click
         Fill105 = Modra
         p105 = 0.25
         pp105 = "C ±0,25%"
         Paty()
     End Sub
-    Private Sub Button145_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button145_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button145.Click
         Fill105 = Fialova
         p105 = 0.1
         pp105 = "B ±0,1%"
         Paty()
     End Sub
-    Private Sub Button146_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button146_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button146.Click
         Fill105 = Zlata
         p105 = 5
         pp105 = "J ±5%"
         Paty()
     End Sub
-    Private Sub Button147_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button147_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button147.Click
         Fill105 = Stribrna
         p105 = 10
         pp105 = "K ±10%"
@@ -741,7 +772,7 @@ Partial Public Class Prevody_BKRezistor
     ''' band picked earlier. Only bands one, two and the multiplier are then repainted, so the ±20%
     ''' choice shows no tolerance band.
     ''' </summary>
-    Private Sub Button148_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button148_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button148.Click
         PictureBox101.Image = ImageList1.Images(0)
         p105 = 20
         pp105 = "M ±20%"
@@ -750,7 +781,7 @@ Partial Public Class Prevody_BKRezistor
         Druhy()
         Ctvrty()
     End Sub
-    Private Sub TabControl1_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs)
+    Private Sub TabControl1_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles TabControl1.Selected
         ' The value saved here is the tab index that Modul_Load reads back on the next start.
         SaveSetting("Setting\Prevody_BKRezistor", "TabPage", e.TabPageIndex.ToString)
     End Sub

@@ -1359,7 +1359,7 @@ Public Class Veliciny_Energie
                 e.Graphics.DrawString(GroupBox2.Text, headerFont, Brushes.Black, X1, Y) 'sloupec 1
                 Y += itemFont.Height + 10
                 e.Graphics.DrawString(InputBox1.Popis.Text & ":   " & _
-                InputBox1.TextBox.Text & " " & InputBox1.Jednotka.Text, itemFont, Brushes.Black, X2, Y) 'sloupec 2
+                InputBox1.TextBox.Text & " " & InputBox1.JednotkaCombo.Text, itemFont, Brushes.Black, X2, Y) 'sloupec 2
                 Y += itemFont.Height
                 e.Graphics.DrawString(InputBox2.Popis.Text & ":   " & _
                 InputBox2.TextBox.Text & " " & InputBox2.Jednotka.Text, itemFont, Brushes.Black, X2, Y) 'sloupec 2

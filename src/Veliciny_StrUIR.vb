@@ -437,12 +437,12 @@ Public Class Veliciny_StrUIR
                 ' InputBox202 is not checked because its list always has a selection.
                 If InputBox201.TextBox.Text = String.Empty Or InputBox203.TextBox.Text = String.Empty Or InputBox204.TextBox.Text = String.Empty Then Exit Sub
 
-                ' The value is √(power factor) × phase voltage × current × number of phases.
-                ' Example: 0.81, 230 V, 10 A and 3 phases give 0.9 × 230 × 10 × 3 = 6210.
+                ' The value is power factor × phase voltage × current × number of phases.
+                ' Example: 0.8, 230 V, 10 A and 3 phases give 0.8 × 230 × 10 × 3 = 5520.
                 Dim pom As Double
 
                 'Vyraz
-                pom = Math.Sqrt(CDbl(InputBox204.TextBox.Text)) * CDbl(InputBox201.TextBox.Text) * CDbl(InputBox203.TextBox.Text) * CDbl(InputBox202.PopisVyber.Text)
+                pom = CDbl(InputBox204.TextBox.Text) * CDbl(InputBox201.TextBox.Text) * CDbl(InputBox203.TextBox.Text) * CDbl(InputBox202.PopisVyber.Text)
 
                 Dim Place As Byte = 3  'Minimální pozice
                 Dim Zaokr As Byte = 7

@@ -9,9 +9,9 @@ Partial Public Class Zapojeni_Rozsahy
         If RadioButton1.Checked = True Then
             ' SaveSetting stores the choice in the per-user VB settings in the registry, so it
             ' survives a restart. "1" means RadioButton1 is checked, "2" means it is not.
-            SaveSetting("Setting\Mereni_Rozsahy", "Action", "1")
+            SaveSetting("Setting\Zapojeni_Rozsahy", "Action", "1")
         Else
-            SaveSetting("Setting\Mereni_Rozsahy", "Action", "2")
+            SaveSetting("Setting\Zapojeni_Rozsahy", "Action", "2")
         End If
         ShowPicture()
         ' The results belong to the previous wiring choice, so they are cleared on every switch.

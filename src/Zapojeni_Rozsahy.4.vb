@@ -180,9 +180,9 @@ Partial Public Class Zapojeni_Rozsahy
     End Sub
 
     Private Sub Modul_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Index 52 selects this module's icon in the shared image list, so reordering that list
+        ' Index 45 selects this module's icon in the shared image list, so reordering that list
         ' changes the icon.
-        ModulIcon.Image = MDIEasyElectro.ModulIcon.Images(52)
+        ModulIcon.Image = MDIEasyElectro.ModulIcon.Images(45)
         ' Pressing Esc on this form clicks cmdCls of the main window.
         Me.CancelButton = MDIEasyElectro.cmdCls
 
@@ -467,7 +467,7 @@ Partial Public Class Zapojeni_Rozsahy
         GroupBox103.Visible = False
 
         'Karta
-        If ReadSetting("Setting\Mereni_Rozsahy", "TabPage") = "0" Then
+        If ReadSetting("Setting\Zapojeni_Rozsahy", "TabPage") = "0" Then
             ' Only the stored value "0" opens the ammeter tab. Any other value opens the voltmeter
             ' tab.
             TabControl1.SelectTab(0)
@@ -479,7 +479,7 @@ Partial Public Class Zapojeni_Rozsahy
         End If
 
         'Načte poslední zadání
-        If ReadSetting("Setting\Mereni_Rozsahy", "Action") = "1" Then
+        If ReadSetting("Setting\Zapojeni_Rozsahy", "Action") = "1" Then
             ' Only the stored value "1" selects the simple shunt. Anything else selects the Ayrton
             ' shunt.
             RadioButton1.Checked = True

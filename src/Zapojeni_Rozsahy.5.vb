@@ -296,8 +296,8 @@ Partial Public Class Zapojeni_Rozsahy
 
     'Panel Tab Control 
     Private Sub TabControl1_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles TabControl1.Selected
-        ' The selected tab index is stored as text under Setting\Mereni_Rozsahy.
-        SaveSetting("Setting\Mereni_Rozsahy", "TabPage", e.TabPageIndex.ToString)
+        ' The selected tab index is stored as text under Setting\Zapojeni_Rozsahy.
+        SaveSetting("Setting\Zapojeni_Rozsahy", "TabPage", e.TabPageIndex.ToString)
         ' AcceptButton follows the visible tab, so Enter adds a range to that tab's list.
         If e.TabPageIndex = 0 Then
             Me.AcceptButton = Pridat1
