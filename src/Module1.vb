@@ -391,6 +391,31 @@ Module Module1
         Nasobek = I
     End Sub
 
+    'Tisk skupiny zadání nebo výsledku: nadpis skupiny a viditelné InputBoxy (popis, hodnota, jednotka)
+    Public Sub TiskSkupiny(ByVal g As Graphics, ByVal Skupina As GroupBox, ByRef Y As Integer, ByVal X1 As Integer, _
+    ByVal X2 As Integer, ByVal headerFont As Font, ByVal itemFont As Font)
+        g.DrawString(Skupina.Text, headerFont, Brushes.Black, X1, Y)
+        Y += itemFont.Height + 10
+        For Each Radek As InputBox In Skupina.Controls.OfType(Of InputBox)().Where(Function(b) b.Visible).OrderBy(Function(b) b.Top)
+            Dim Hodnota As String
+            If Radek.Vysledek.Visible Then
+                Hodnota = Radek.Vysledek.Text
+            ElseIf Radek.PopisVyber.Visible Then
+                Hodnota = Radek.PopisVyber.Text
+            Else
+                Hodnota = Radek.TextBox.Text
+            End If
+            If Radek.JednotkaCombo.Visible Then
+                Hodnota = Hodnota & " " & Radek.JednotkaCombo.Text
+            ElseIf Radek.Jednotka.Visible Then
+                Hodnota = Hodnota & " " & Radek.Jednotka.Text
+            End If
+            g.DrawString(Radek.Popis.Text & ":   " & Hodnota, itemFont, Brushes.Black, X2, Y)
+            Y += itemFont.Height
+        Next
+        Y += 20
+    End Sub
+
     'PrevCasu
     Public Sub PrevTime(ByRef CasZdroj As Integer, ByRef CasDen As Integer, ByRef CasHodina As Integer, ByRef CasMinuta As Integer, ByRef CasSekunda As Integer)
         On Error Resume Next

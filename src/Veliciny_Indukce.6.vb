@@ -75,27 +75,7 @@ Partial Public Class Veliciny_Indukce
             Skupiny = New GroupBox() {GroupBox202, GroupBox203}
         End If
         For Each Skupina As GroupBox In Skupiny
-            e.Graphics.DrawString(Skupina.Text, headerFont, Brushes.Black, X1, Y)
-            Y += itemFont.Height + 10
-            Dim Radky = Skupina.Controls.OfType(Of InputBox)().Where(Function(b) b.Visible).OrderBy(Function(b) b.Top)
-            For Each Radek As InputBox In Radky
-                Dim Hodnota As String
-                If Radek.Vysledek.Visible Then
-                    Hodnota = Radek.Vysledek.Text
-                ElseIf Radek.PopisVyber.Visible Then
-                    Hodnota = Radek.PopisVyber.Text
-                Else
-                    Hodnota = Radek.TextBox.Text
-                End If
-                If Radek.JednotkaCombo.Visible Then
-                    Hodnota = Hodnota & " " & Radek.JednotkaCombo.Text
-                ElseIf Radek.Jednotka.Visible Then
-                    Hodnota = Hodnota & " " & Radek.Jednotka.Text
-                End If
-                e.Graphics.DrawString(Radek.Popis.Text & ":   " & Hodnota, itemFont, Brushes.Black, X2, Y)
-                Y += itemFont.Height
-            Next
-            Y += 20
+            TiskSkupiny(e.Graphics, Skupina, Y, X1, X2, headerFont, itemFont)
         Next
 
         'Footer

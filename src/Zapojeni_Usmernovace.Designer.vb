@@ -199,7 +199,7 @@ Partial Class Zapojeni_Usmernovace
         Me.Panel2.Controls.Add(Me.PictureBox4)
         Me.Panel2.Location = New System.Drawing.Point(0, 0)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(460, 690)
+        Me.Panel2.Size = New System.Drawing.Size(620, 690)
         Me.Panel2.TabIndex = 0
         '
         'GroupBox1
@@ -208,7 +208,7 @@ Partial Class Zapojeni_Usmernovace
         Me.GroupBox1.Controls.Add(Me.RadioButton2)
         Me.GroupBox1.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(440, 70)
+        Me.GroupBox1.Size = New System.Drawing.Size(600, 70)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         '
@@ -236,7 +236,7 @@ Partial Class Zapojeni_Usmernovace
         Me.GroupBox2.Controls.Add(Me.CheckBox2)
         Me.GroupBox2.Location = New System.Drawing.Point(6, 82)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(440, 176)
+        Me.GroupBox2.Size = New System.Drawing.Size(600, 176)
         Me.GroupBox2.TabIndex = 1
         Me.GroupBox2.TabStop = False
         '
@@ -274,6 +274,7 @@ Partial Class Zapojeni_Usmernovace
         '
         'CheckBox1
         '
+        Me.CheckBox1.AutoSize = True
         Me.CheckBox1.Location = New System.Drawing.Point(24, 127)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(400, 20)
@@ -281,7 +282,8 @@ Partial Class Zapojeni_Usmernovace
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(24, 150)
+        Me.CheckBox2.AutoSize = True
+        Me.CheckBox2.Location = New System.Drawing.Point(24, 127)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(400, 20)
         Me.CheckBox2.TabIndex = 5
@@ -297,7 +299,7 @@ Partial Class Zapojeni_Usmernovace
         Me.GroupBox3.Controls.Add(Me.InputBox11)
         Me.GroupBox3.Location = New System.Drawing.Point(6, 264)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(440, 208)
+        Me.GroupBox3.Size = New System.Drawing.Size(600, 208)
         Me.GroupBox3.TabIndex = 2
         Me.GroupBox3.TabStop = False
         '
@@ -416,7 +418,7 @@ Partial Class Zapojeni_Usmernovace
         Me.Panel102.Controls.Add(Me.PictureBox104)
         Me.Panel102.Location = New System.Drawing.Point(0, 0)
         Me.Panel102.Name = "Panel102"
-        Me.Panel102.Size = New System.Drawing.Size(460, 690)
+        Me.Panel102.Size = New System.Drawing.Size(620, 690)
         Me.Panel102.TabIndex = 0
         '
         'GroupBox101
@@ -425,7 +427,7 @@ Partial Class Zapojeni_Usmernovace
         Me.GroupBox101.Controls.Add(Me.RadioButton102)
         Me.GroupBox101.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox101.Name = "GroupBox101"
-        Me.GroupBox101.Size = New System.Drawing.Size(440, 70)
+        Me.GroupBox101.Size = New System.Drawing.Size(600, 70)
         Me.GroupBox101.TabIndex = 0
         Me.GroupBox101.TabStop = False
         '
@@ -453,7 +455,7 @@ Partial Class Zapojeni_Usmernovace
         Me.GroupBox102.Controls.Add(Me.CheckBox102)
         Me.GroupBox102.Location = New System.Drawing.Point(6, 82)
         Me.GroupBox102.Name = "GroupBox102"
-        Me.GroupBox102.Size = New System.Drawing.Size(440, 176)
+        Me.GroupBox102.Size = New System.Drawing.Size(600, 176)
         Me.GroupBox102.TabIndex = 1
         Me.GroupBox102.TabStop = False
         '
@@ -491,6 +493,7 @@ Partial Class Zapojeni_Usmernovace
         '
         'CheckBox101
         '
+        Me.CheckBox101.AutoSize = True
         Me.CheckBox101.Location = New System.Drawing.Point(24, 127)
         Me.CheckBox101.Name = "CheckBox101"
         Me.CheckBox101.Size = New System.Drawing.Size(400, 20)
@@ -498,7 +501,8 @@ Partial Class Zapojeni_Usmernovace
         '
         'CheckBox102
         '
-        Me.CheckBox102.Location = New System.Drawing.Point(24, 150)
+        Me.CheckBox102.AutoSize = True
+        Me.CheckBox102.Location = New System.Drawing.Point(24, 127)
         Me.CheckBox102.Name = "CheckBox102"
         Me.CheckBox102.Size = New System.Drawing.Size(400, 20)
         Me.CheckBox102.TabIndex = 5
@@ -514,7 +518,7 @@ Partial Class Zapojeni_Usmernovace
         Me.GroupBox103.Controls.Add(Me.InputBox111)
         Me.GroupBox103.Location = New System.Drawing.Point(6, 264)
         Me.GroupBox103.Name = "GroupBox103"
-        Me.GroupBox103.Size = New System.Drawing.Size(440, 208)
+        Me.GroupBox103.Size = New System.Drawing.Size(600, 208)
         Me.GroupBox103.TabIndex = 2
         Me.GroupBox103.TabStop = False
         '
@@ -633,7 +637,7 @@ Partial Class Zapojeni_Usmernovace
         Me.Panel202.Controls.Add(Me.PictureBox204)
         Me.Panel202.Location = New System.Drawing.Point(0, 0)
         Me.Panel202.Name = "Panel202"
-        Me.Panel202.Size = New System.Drawing.Size(460, 690)
+        Me.Panel202.Size = New System.Drawing.Size(620, 690)
         Me.Panel202.TabIndex = 0
         '
         'GroupBox201
@@ -642,7 +646,7 @@ Partial Class Zapojeni_Usmernovace
         Me.GroupBox201.Controls.Add(Me.RadioButton202)
         Me.GroupBox201.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox201.Name = "GroupBox201"
-        Me.GroupBox201.Size = New System.Drawing.Size(440, 70)
+        Me.GroupBox201.Size = New System.Drawing.Size(600, 70)
         Me.GroupBox201.TabIndex = 0
         Me.GroupBox201.TabStop = False
         '
@@ -670,7 +674,7 @@ Partial Class Zapojeni_Usmernovace
         Me.GroupBox202.Controls.Add(Me.CheckBox202)
         Me.GroupBox202.Location = New System.Drawing.Point(6, 82)
         Me.GroupBox202.Name = "GroupBox202"
-        Me.GroupBox202.Size = New System.Drawing.Size(440, 176)
+        Me.GroupBox202.Size = New System.Drawing.Size(600, 176)
         Me.GroupBox202.TabIndex = 1
         Me.GroupBox202.TabStop = False
         '
@@ -708,6 +712,7 @@ Partial Class Zapojeni_Usmernovace
         '
         'CheckBox201
         '
+        Me.CheckBox201.AutoSize = True
         Me.CheckBox201.Location = New System.Drawing.Point(24, 127)
         Me.CheckBox201.Name = "CheckBox201"
         Me.CheckBox201.Size = New System.Drawing.Size(400, 20)
@@ -715,7 +720,8 @@ Partial Class Zapojeni_Usmernovace
         '
         'CheckBox202
         '
-        Me.CheckBox202.Location = New System.Drawing.Point(24, 150)
+        Me.CheckBox202.AutoSize = True
+        Me.CheckBox202.Location = New System.Drawing.Point(24, 127)
         Me.CheckBox202.Name = "CheckBox202"
         Me.CheckBox202.Size = New System.Drawing.Size(400, 20)
         Me.CheckBox202.TabIndex = 5
@@ -731,7 +737,7 @@ Partial Class Zapojeni_Usmernovace
         Me.GroupBox203.Controls.Add(Me.InputBox211)
         Me.GroupBox203.Location = New System.Drawing.Point(6, 264)
         Me.GroupBox203.Name = "GroupBox203"
-        Me.GroupBox203.Size = New System.Drawing.Size(440, 208)
+        Me.GroupBox203.Size = New System.Drawing.Size(600, 208)
         Me.GroupBox203.TabIndex = 2
         Me.GroupBox203.TabStop = False
         '
@@ -850,7 +856,7 @@ Partial Class Zapojeni_Usmernovace
         Me.Panel302.Controls.Add(Me.PictureBox304)
         Me.Panel302.Location = New System.Drawing.Point(0, 0)
         Me.Panel302.Name = "Panel302"
-        Me.Panel302.Size = New System.Drawing.Size(460, 690)
+        Me.Panel302.Size = New System.Drawing.Size(620, 690)
         Me.Panel302.TabIndex = 0
         '
         'GroupBox301
@@ -859,7 +865,7 @@ Partial Class Zapojeni_Usmernovace
         Me.GroupBox301.Controls.Add(Me.RadioButton302)
         Me.GroupBox301.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox301.Name = "GroupBox301"
-        Me.GroupBox301.Size = New System.Drawing.Size(440, 70)
+        Me.GroupBox301.Size = New System.Drawing.Size(600, 70)
         Me.GroupBox301.TabIndex = 0
         Me.GroupBox301.TabStop = False
         '
@@ -887,7 +893,7 @@ Partial Class Zapojeni_Usmernovace
         Me.GroupBox302.Controls.Add(Me.CheckBox302)
         Me.GroupBox302.Location = New System.Drawing.Point(6, 82)
         Me.GroupBox302.Name = "GroupBox302"
-        Me.GroupBox302.Size = New System.Drawing.Size(440, 176)
+        Me.GroupBox302.Size = New System.Drawing.Size(600, 176)
         Me.GroupBox302.TabIndex = 1
         Me.GroupBox302.TabStop = False
         '
@@ -925,6 +931,7 @@ Partial Class Zapojeni_Usmernovace
         '
         'CheckBox301
         '
+        Me.CheckBox301.AutoSize = True
         Me.CheckBox301.Location = New System.Drawing.Point(24, 127)
         Me.CheckBox301.Name = "CheckBox301"
         Me.CheckBox301.Size = New System.Drawing.Size(400, 20)
@@ -932,7 +939,8 @@ Partial Class Zapojeni_Usmernovace
         '
         'CheckBox302
         '
-        Me.CheckBox302.Location = New System.Drawing.Point(24, 150)
+        Me.CheckBox302.AutoSize = True
+        Me.CheckBox302.Location = New System.Drawing.Point(24, 127)
         Me.CheckBox302.Name = "CheckBox302"
         Me.CheckBox302.Size = New System.Drawing.Size(400, 20)
         Me.CheckBox302.TabIndex = 5
@@ -948,7 +956,7 @@ Partial Class Zapojeni_Usmernovace
         Me.GroupBox303.Controls.Add(Me.InputBox311)
         Me.GroupBox303.Location = New System.Drawing.Point(6, 264)
         Me.GroupBox303.Name = "GroupBox303"
-        Me.GroupBox303.Size = New System.Drawing.Size(440, 208)
+        Me.GroupBox303.Size = New System.Drawing.Size(600, 208)
         Me.GroupBox303.TabIndex = 2
         Me.GroupBox303.TabStop = False
         '
