@@ -52,3 +52,41 @@ Module Pomocnik
     End Function
 
 End Module
+
+''' <summary>
+''' Test za aktivací: test sám nastaví SW a Desetiny (program to nikdy nedělá) a po sobě vrátí zkušební stav.
+''' </summary>
+Public MustInherit Class ZaAktivaci
+    Implements IDisposable
+
+    Protected m As MDIEasyElectro
+
+    Public Sub New()
+        m = Hlavni()
+        SW = 1
+        Desetiny = "0.###"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        SW = 0
+        Desetiny = "0"
+    End Sub
+
+    ''' <summary>Vyplní pole a opustí ho, takže proběhne jeho kontrola (Validating), pak stiskne Výpočet.</summary>
+    Protected Sub Zadej(ByVal Box As InputBox, ByVal Hodnota As String)
+        Box.TextBox.Focus()
+        Box.TextBox.Text = Hodnota
+        m.cmdCal.Focus()
+        Application.DoEvents()
+    End Sub
+
+    Protected Sub Vypocti()
+        Odpovidat(DialogResult.OK)
+        m.cmdCal.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Protected Function Vysledek(ByVal Box As InputBox) As String
+        Return Box.Vysledek.Text & " " & Box.Jednotka.Text
+    End Function
+End Class
