@@ -5,7 +5,7 @@ Public Class HlavniOkno
         Dim m As MDIEasyElectro = Hlavni()
         Assert.Equal(0, CInt(SW))
         Assert.Matches("^EasyElectro - Počet dní do aktivace: \d+$", m.Text)
-        Assert.Contains(Dialogy, Function(d) d.StartsWith("Omezeni|"))
+        Assert.Contains(DialogyStartu, Function(d) d.StartsWith("Omezeni|"))
         Dim Kategorie = m.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text & ":" & n.GetNodeCount(True)).ToArray()
         Assert.Equal({"Tabulky:14", "Převody:9", "Veličiny:15", "Zapojení:9", "Ostatní:7"}, Kategorie)
     End Sub

@@ -7,6 +7,7 @@ Imports System.Reflection
 Module Pomocnik
 
     Public Dialogy As New List(Of String)
+    Public DialogyStartu As List(Of String)
     Private Odpoved As DialogResult = DialogResult.OK
     Private Obsluha As Action(Of Form)
     Private WithEvents Hodiny As New Timer With {.Interval = 150}
@@ -17,6 +18,7 @@ Module Pomocnik
             Odpovidat(DialogResult.OK)
             f.Show()
             Application.DoEvents()
+            DialogyStartu = New List(Of String)(Dialogy)
         End If
         Return f
     End Function

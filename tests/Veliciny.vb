@@ -51,4 +51,60 @@ Public Class Veliciny
         Assert.Equal("50 μWs", Vysledek(f.InputBox3))
     End Sub
 
+    <Fact>
+    Public Sub Stridavy_vykon_3_faze_230V_10A_ucinik_08_je_5_52kW()
+        Dim f As Veliciny_StrUIR = Otevri("Node035")
+        f.TabControl1.SelectTab(2)
+        f.InputBox202.PopisVyber.SelectedIndex = 2
+        Zadej(f.InputBox201, "230")
+        Zadej(f.InputBox203, "10")
+        Zadej(f.InputBox204, "0.8")
+        Vypocti()
+        Assert.Equal("5.52 KW", Vysledek(f.InputBox205))
+    End Sub
+
+    <Fact>
+    Public Sub Uroven_20dB()
+        Dim f As Veliciny_Utlum = Otevri("Node037")
+        f.CheckBox1.Checked = False
+        Zadej(f.InputBox1, "20")
+        Vypocti()
+        Assert.Equal("10", f.InputBox3.Vysledek.Text)
+        Assert.Equal("100 mW", Vysledek(f.InputBox4))
+    End Sub
+
+    <Fact>
+    Public Sub Indukcnost_jednovrstve_civky_a_zavity_z_tabulky_vodicu()
+        Dim f As Veliciny_Indukce = Otevri("Node027")
+        f.TabControl1.SelectTab(0)
+        f.RadioButton1.Checked = True
+        Zadej(f.InputBox1, "10")
+        Zadej(f.InputBox2, "20")
+        Zadej(f.InputBox3, "40")
+        Vypocti()
+        Assert.Equal("805.682 nH", Vysledek(f.InputBox5))
+
+        f.RadioButton2.Checked = True
+        f.InputBox1.JednotkaCombo.SelectedIndex = 0
+        Zadej(f.InputBox1, "10")
+        Zadej(f.InputBox2, "0.33")
+        Zadej(f.InputBox4, "20")
+        Vypocti()
+        Assert.Contains(Dialogy, Function(d) d.Contains("Chybný typ vodiče"))
+        Assert.Equal("", f.InputBox5.Vysledek.Text)
+
+        Zadej(f.InputBox2, "0.5")
+        f.InputBox3.PopisVyber.SelectedIndex = 0
+        Vypocti()
+        Assert.Empty(Dialogy)
+        Dim N As Double = CDbl(f.InputBox5.Vysledek.Text)
+        Dim Delka As Double = CDbl(f.InputBox6.Vysledek.Text)
+        ' závity lakovaného drátu 0.5 mm (vnější průměr 0.545 mm) vedle sebe dávají délku vinutí
+        Dim Zavity As Double = Delka / 0.545
+        Assert.InRange(Zavity, N - 0.5, N + 0.5)
+        ' a zpětně tatáž cívka má zadaných 10 μH
+        Dim L As Double = PI ^ 2 * Zavity ^ 2 * 2 ^ 2 * 0.001 / ((Delka / 10) * (1 + 0.45 * (2 / (Delka / 10))))
+        Assert.InRange(L, 9.5, 10.5)
+    End Sub
+
 End Class
