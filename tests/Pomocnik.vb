@@ -44,6 +44,11 @@ Module Pomocnik
     End Sub
 
     ''' <summary>Otevře stránku kliknutím na uzel stromu, jako to dělá uživatel.</summary>
+    Public Sub Klik(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
     Public Function Otevri(ByVal Uzel As String) As Form
         Dim m As MDIEasyElectro = Hlavni()
         Dim n As TreeNode = m.TreeView1.Nodes.Find(Uzel, True)(0)

@@ -1,0 +1,69 @@
+Public Class Zapojeni
+    Inherits ZaAktivaci
+
+    <Fact>
+    Public Sub Nezatizeny_delic_12V_na_1k_a_2k_dava_8V()
+        Dim f As Zapojeni_Delice = Otevri("Node040")
+        f.TabControl1.SelectTab(0)
+        f.RadioButton2.Checked = True
+        f.InputBox2.JednotkaCombo.SelectedIndex = 1
+        f.InputBox3.JednotkaCombo.SelectedIndex = 1
+        Zadej(f.InputBox1, "12")
+        Zadej(f.InputBox2, "1")
+        Zadej(f.InputBox3, "2")
+        Vypocti()
+        Assert.Equal("8", f.InputBox4.Vysledek.Text)
+        Assert.Equal("16 mW", Vysledek(f.InputBox5))
+        Assert.Equal("32 mW", Vysledek(f.InputBox6))
+    End Sub
+
+    <Fact>
+    Public Sub Nasobic_dvou_stupnu()
+        Dim f As Zapojeni_Nasobic = Otevri("Node041")
+        f.InputBox3.PopisVyber.SelectedIndex = 0
+        Zadej(f.InputBox1, "100")
+        Zadej(f.InputBox2, "5")
+        Vypocti()
+        Assert.Equal("235.294", f.InputBox4.Vysledek.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Bocnik_ampermetru_pro_rozsah_1A()
+        Dim f As Zapojeni_Rozsahy = Otevri("Node044")
+        f.TabControl1.SelectTab(0)
+        f.RadioButton1.Checked = True
+        f.InputBox1.JednotkaCombo.SelectedIndex = 1
+        Zadej(f.InputBox1, "1")
+        Zadej(f.InputBox2, "100")
+        f.InputBox2.JednotkaCombo.SelectedIndex = 1
+        f.InputBox3.JednotkaCombo.SelectedIndex = 2
+        Zadej(f.InputBox3, "1")
+        f.Pridat1.PerformClick()
+        Assert.Equal(1, f.ListView1.Items.Count)
+        Vypocti()
+        Assert.Equal("100.1 mΩ|99.9 mW", Vysledek(f.InputBox4) & "|" & Vysledek(f.InputBox5))
+    End Sub
+
+    <Fact>
+    Public Sub Mustkovy_usmernovac_12V_s_filtraci()
+        Dim f As Zapojeni_Usmernovace = Otevri("Node045")
+        f.TabControl1.SelectTab(2)
+        f.RadioButton202.Checked = True
+        If Not f.CheckBox201.Checked Then Klik(f.CheckBox201)
+        If f.CheckBox202.Checked Then Klik(f.CheckBox202)
+        Zadej(f.InputBox201, "230")
+        Zadej(f.InputBox202, "12")
+        f.InputBox203.JednotkaCombo.SelectedIndex = 1
+        Zadej(f.InputBox203, "1")
+        Zadej(f.InputBox204, "80")
+        Vypocti()
+        Assert.Equal("15.371 V", Vysledek(f.InputBox205))
+        Assert.Equal("16.971 V", Vysledek(f.InputBox206))
+        Assert.Equal("0.5 A", Vysledek(f.InputBox207))
+        Assert.Equal("16.65 VA", Vysledek(f.InputBox208))
+        Assert.Equal("6505.943 μF", Vysledek(f.InputBox209))
+        Assert.Equal("15.371 V", Vysledek(f.InputBox210))
+        Assert.Equal("0.072 A", Vysledek(f.InputBox211))
+    End Sub
+
+End Class
