@@ -35,3 +35,61 @@ Public Class Ostatni
     End Sub
 
 End Class
+
+Public Class Hledani
+    Inherits ZaAktivaci
+
+    Private Function Radky(ByVal List As ListView) As List(Of String)
+        Return List.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))).ToList()
+    End Function
+
+    <Fact>
+    Public Sub Automaticky_1k_z_rady_E12_najde_dvojice_blizko_1k()
+        SaveSetting("Setting\Ostatni_Hledani", "Rada", "2")
+        Dim f As Ostatni_Hledani = Otevri("Node052")
+        f.TabControl1.SelectTab(0)
+        f.InputBox1.JednotkaCombo.SelectedIndex = 1
+        Zadej(f.InputBox1, "1")
+        Vypocti()
+        SaveSetting("Setting\Ostatni_Hledani", "Rada", "3")
+        ' přesnost hledání je dána zadáním (1 kΩ: na desetiny kΩ), odchylka od zaokrouhlené hodnoty
+        Assert.Contains("1.8 KΩ+2.2 KΩ|Paralelní kombinace|1 KΩ|0 %", Radky(f.List1))
+        Assert.Contains("1.2 KΩ+4.7 KΩ|Paralelní kombinace|1 KΩ|0 %", Radky(f.List1))
+        Assert.Contains("1.2 KΩ+1.2 KΩ|Paralelní kombinace|600 Ω|40 %", Radky(f.List1))
+    End Sub
+
+    <Fact>
+    Public Sub Rucne_pet_rezistoru_seriove()
+        Dim f As Ostatni_Hledani = Otevri("Node052")
+        f.TabControl1.SelectTab(1)
+        f.InputBox101.JednotkaCombo.SelectedIndex = 0
+        f.InputBox102.PopisVyber.SelectedIndex = 1
+        f.InputBox103.PopisVyber.SelectedIndex = 0
+        f.InputBox104.PopisVyber.SelectedIndex = 3
+        Zadej(f.InputBox101, "5")
+        Vypocti()
+        Assert.Equal({"1 Ω+1 Ω+1 Ω+1 Ω+1 Ω|Sériová kombinace|5 Ω|0 %"}, Radky(f.List101).Take(1))
+        Assert.False(f.Stop101.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Storno_ukonci_hledani_a_ponecha_nalezene()
+        Dim f As Ostatni_Hledani = Otevri("Node052")
+        f.TabControl1.SelectTab(0)
+        f.InputBox1.JednotkaCombo.SelectedIndex = 1
+        Zadej(f.InputBox1, "1")
+        Dim Stisk As New Timer With {.Interval = 1500}
+        Dim Cas As String = String.Empty
+        AddHandler Stisk.Tick, Sub()
+                                   Stisk.Stop()
+                                   Cas = f.InputBox2.Popis.Text
+                                   f.Stop1.PerformClick()
+                               End Sub
+        Stisk.Start()
+        Vypocti()
+        Assert.Matches("Zbývající čas: .*\d+ s$", Cas)
+        Assert.False(f.Stop1.Enabled)
+        Assert.InRange(f.List1.Items.Count, 1, 400)
+    End Sub
+
+End Class
