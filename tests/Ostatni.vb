@@ -34,6 +34,20 @@ Public Class Ostatni
         Assert.Equal("0.1", f.InputBox4.Vysledek.Text)
     End Sub
 
+    <Fact>
+    Public Sub Transformator_z_jadra_32mm()
+        Dim f As Ostatni_Trafo = Otevri("Node051")
+        f.TabControl1.SelectTab(0)
+        f.RadioButton1.Checked = True
+        Zadej(f.InputBox1, "32")
+        Zadej(f.InputBox2, "12")
+        Zadej(f.InputBox3, "90")
+        Vypocti()
+        Assert.Equal("76.441", f.InputBox7.Vysledek.Text)
+        Assert.Equal("6.37 A", Vysledek(f.InputBox8))
+        Assert.Equal("10.24", f.InputBox9.Vysledek.Text)
+    End Sub
+
 End Class
 
 Public Class Hledani
