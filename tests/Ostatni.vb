@@ -1,3 +1,4 @@
+<Collection("Okno")>
 Public Class Ostatni
     Inherits ZaAktivaci
 
@@ -50,6 +51,7 @@ Public Class Ostatni
 
 End Class
 
+<Collection("Okno")>
 Public Class Hledani
     Inherits ZaAktivaci
 

@@ -10,6 +10,7 @@ Module Pomocnik
     Public DialogyStartu As List(Of String)
     Private Odpoved As DialogResult = DialogResult.OK
     Private Obsluha As Action(Of Form)
+    Private Obslouzene As New HashSet(Of Form)
     Private WithEvents Hodiny As New Timer With {.Interval = 150}
 
     Public Function Hlavni() As MDIEasyElectro
@@ -28,16 +29,26 @@ Module Pomocnik
         Odpoved = Vysledek
         Obsluha = Akce
         Dialogy.Clear()
+        Obslouzene.Clear()
         Hodiny.Start()
     End Sub
 
     Private Sub Hodiny_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Hodiny.Tick
         Dim Formy As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
         For Each f As Form In Formy
-            If f.Modal And f.Visible Then
+            If f.Modal And f.Visible And Not Obslouzene.Contains(f) Then
+                ' Akce může otevřít další dialog; ten obslouží vnořený tik, tento se už znovu neobsluhuje.
+                Obslouzene.Add(f)
                 Dim Pole As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Dialogy.Add(f.Name & "|" & f.Text & "|" & If(Pole Is Nothing, "", CStr(Pole.GetValue(f))))
-                If Obsluha IsNot Nothing Then Obsluha(f)
+                If Obsluha IsNot Nothing Then
+                    ' Dialog otevřený akcí (např. MessageBox) obslouží další časovač; tento tik zatím běží.
+                    Dim Vnoreny As New Timer With {.Interval = 150}
+                    AddHandler Vnoreny.Tick, AddressOf Hodiny_Tick
+                    Vnoreny.Start()
+                    Obsluha(f)
+                    Vnoreny.Dispose()
+                End If
                 If f.Visible Then f.DialogResult = Odpoved
             End If
         Next
@@ -96,4 +107,24 @@ Public MustInherit Class ZaAktivaci
     Protected Function Vysledek(ByVal Box As InputBox) As String
         Return Box.Vysledek.Text & " " & Box.Jednotka.Text
     End Function
+End Class
+
+''' <summary>
+''' Všechny testy sdílejí jedno hlavní okno. Na konci se okna uvolní a finalizují ještě za běhu GDI+;
+''' při uvolnění domény by finalizace formulářů pod Mono selhala a runner by nevypsal výsledek.
+''' </summary>
+<CollectionDefinition("Okno")>
+Public Class Okno
+    Implements ICollectionFixture(Of Okno), IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToArray()
+            f.Dispose()
+        Next
+        For Each f As Form In {EasyElectro.My.MyProject.Forms.Aktivace, EasyElectro.My.MyProject.Forms.OAplikaci, EasyElectro.My.MyProject.Forms.Aktualizace, EasyElectro.My.MyProject.Forms.Omezeni}
+            f.Dispose()
+        Next
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+    End Sub
 End Class

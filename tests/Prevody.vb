@@ -1,3 +1,4 @@
+<Collection("Okno")>
 Public Class Prevody
     Inherits ZaAktivaci
 

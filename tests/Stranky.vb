@@ -1,3 +1,4 @@
+<Collection("Okno")>
 Public Class Stranky
 
     ''' <summary>Každý uzel stromu otevře svou stránku jako aktivní dítě hlavního okna.</summary>

@@ -1,3 +1,4 @@
+<Collection("Okno")>
 Public Class Tabulky
     Inherits ZaAktivaci
 
