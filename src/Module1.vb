@@ -444,7 +444,7 @@ Module Module1
 
     'Restart aplikace
     Public Sub RestartApp()
-        Process.Start(AppPath & "easyelectro.exe")
+        Process.Start(Application.ExecutablePath)
         End
     End Sub
 
