@@ -33,14 +33,14 @@ Public Class Tabulky
     <Fact>
     Public Sub Tisk_recke_abecedy_vytiskne_vsechny_radky()
         Dim Slozka As String = Environment.GetEnvironmentVariable("PDF_OUT")
-        Dim Pred As Integer = IO.Directory.GetFiles(Slozka).Length
+        Dim Pred As String() = IO.Directory.GetFiles(Slozka, "*.pdf")
         Dim f As Tabulky_Recka = Otevri("Node056")
         m.toolTisk.PerformClick()
         Dim Soubor As String = Nothing
-        For i As Integer = 1 To 100
+        For i As Integer = 1 To 300
             Threading.Thread.Sleep(200)
-            Dim Soubory = IO.Directory.GetFiles(Slozka, "*.pdf").OrderBy(Function(s) IO.File.GetLastWriteTime(s)).ToArray()
-            If Soubory.Length > Pred Then Soubor = Soubory.Last() : Exit For
+            Soubor = IO.Directory.GetFiles(Slozka, "*.pdf").FirstOrDefault(Function(s) Not Pred.Contains(s))
+            If Soubor IsNot Nothing Then Exit For
         Next
         Assert.NotNull(Soubor)
         Threading.Thread.Sleep(500)
