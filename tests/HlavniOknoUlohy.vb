@@ -38,7 +38,7 @@ Public Class HlavniOknoUlohy
 
     <Fact>
     Public Sub Nahled_a_tiskovy_dialog_dojdou_na_stranku()
-        Dim f As Tabulky_Recka = Otevri("Node056")
+        Dim f As Tabulky_Spektrum = Otevri("Node057")
         Dim Typy As New List(Of String)
         Odpovidat(DialogResult.Cancel, Sub(d) Typy.Add(d.GetType().Name))
         m.mnuNahled.PerformClick()
