@@ -28,3 +28,25 @@ Public Class Stranky
     End Sub
 
 End Class
+
+<Collection("Okno")>
+Public Class TiskStranek
+    Inherits ZaAktivaci
+
+    ''' <summary>Náhled tisku každé stránky, která tiskne, proběhne bez chyby (PrintPage všech stránek).</summary>
+    <Fact>
+    Public Sub Nahled_tisku_kazde_stranky()
+        Dim Chyby As New List(Of String)
+        For Each Uzel As String In {"Node057", "Node054", "Node055", "Node056", "Node008", "Node010", "Node012", "Node013",
+                                   "Node015", "Node016", "Node017", "Node058", "Node019", "Node020", "Node021",
+                                   "Node024", "Node025", "Node026", "Node027", "Node030", "Node035", "Node037",
+                                   "Node040", "Node041", "Node044", "Node045", "Node047", "Node049", "Node050", "Node051", "Node052"}
+            Dim f As Form = Otevri(Uzel)
+            Odpovidat(DialogResult.Cancel)
+            m.mnuNahled.PerformClick()
+            If Dialogy.Count <> 1 OrElse Not Dialogy(0).StartsWith("|") Then Chyby.Add(f.Name & ": " & String.Join(";", Dialogy))
+        Next
+        Assert.Empty(Chyby)
+    End Sub
+
+End Class
