@@ -32,7 +32,10 @@ Public Class Zapojeni
     Public Sub Bocnik_ampermetru_pro_rozsah_1A()
         Dim f As Zapojeni_Rozsahy = Otevri("Node044")
         f.TabControl1.SelectTab(0)
+        f.RadioButton2.Checked = True
         f.RadioButton1.Checked = True
+        ' volba se ukládá pod jménem, pod kterým ji Load čte a CreateSetting zakládá
+        Assert.Equal("1", ReadSetting("Setting\Zapojeni_Rozsahy", "Action"))
         f.InputBox1.JednotkaCombo.SelectedIndex = 1
         Zadej(f.InputBox1, "1")
         Zadej(f.InputBox2, "100")
