@@ -50,8 +50,13 @@ Partial Public Class MDIEasyElectro
             ' This is a late-bound call. A child form without TiskNahled raises
             ' MissingMemberException, which is ignored. With no child open, the call on Nothing
             ' falls through to StandardChyba. The specific Catch must stay first, because the
-            ' first matching Catch wins.
+            ' first matching Catch wins. Mono's preview leaves its own print controller on the page's
+            ' document (a Friend member, which late binding does not see), and a later Tisk would
+            ' print nothing: the document gets its own controller back.
+            Dim Dokument As System.Drawing.Printing.PrintDocument = ActiveMdiChild.GetType().GetProperty("PrintDocument1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.GetValue(ActiveMdiChild)
+            Dim Ovladac As System.Drawing.Printing.PrintController = Dokument?.PrintController
             CObj(ActiveMdiChild).TiskNahled()
+            If Dokument IsNot Nothing Then Dokument.PrintController = Ovladac
         Catch dne As System.MissingMemberException
         Catch ex As Exception
             StandardChyba()

@@ -227,7 +227,7 @@ Module Module1
         SaveSetting("Setting\Prevody_CKKeram", "TabPage", "0")
         SaveSetting("Setting\Veliciny_Prace", "TabPage", "0")
         SaveSetting("Setting\Veliciny_Prace", "Action", "1")
-        SaveSetting("Setting\Veliciny_Prace", "Price", "4,30")
+        SaveSetting("Setting\Veliciny_Prace", "Price", Format(4.3, "0.00"))
         SaveSetting("Setting\Veliciny_Energie", "TabPage", "0")
         SaveSetting("Setting\Veliciny_Energie", "Action", "1")
         SaveSetting("Setting\Veliciny_Energie", "Action2", "1")

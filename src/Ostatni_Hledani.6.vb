@@ -208,7 +208,7 @@ Partial Public Class Ostatni_Hledani
     ''' <summary>
     ''' Tries every pair whose series sum equals HledanyR. Unlike the parallel search, this one runs
     ''' from index 0 up to MaxIndex inclusive and does not check Count, so MaxIndex must not exceed
-    ''' the last item index. PresnostHledani is not used.
+    ''' the last item index. The sum is rounded to PresnostHledani decimals, as in the parallel search.
     ''' </summary>
     Private Sub DvaRezistorySerial(ByVal Tab As Byte, ByVal HledanyR As Double, ByVal MaxIndex As Integer, ByVal PresnostHledani As Byte, ByVal Jednotka As String)
         Dim Rezistor1, Rezistor2, RezSoucet, RezultatS As Double
@@ -242,13 +242,8 @@ Partial Public Class Ostatni_Hledani
                         End If
                     End If
 
-                    ' The sum is compared without rounding, so PresnostHledani has no effect in
-                    ' this method. Values that are not exact in binary can miss; for example, 0.1
-                    ' + 0.2 does not equal 0.3.
-                    RezultatS = Rezistor1 + Rezistor2
+                    RezultatS = Math.Round(Rezistor1 + Rezistor2, PresnostHledani)
                     If HledanyR = RezultatS Then
-                        ' RezSoucet is the same sum that just matched HledanyR, so the deviation
-                        ' below is always 0 and every serial match is coloured green.
                         RezSoucet = Rezistor1 + Rezistor2
 
                         Dim StrR1, Jed As String
@@ -325,7 +320,7 @@ Partial Public Class Ostatni_Hledani
                         End If
                     End If
 
-                    RezultatS = Rezistor1 + Rezistor2
+                    RezultatS = Math.Round(Rezistor1 + Rezistor2, PresnostHledani)
                     If HledanyR = RezultatS Then
                         RezSoucet = Rezistor1 + Rezistor2
 

@@ -6,7 +6,8 @@ Partial Public Class Ostatni_Hledani
 
 #Region "Hledání rezistorů"
     ''' <summary>
-    ''' Lists every unordered triple from indexes 0..MaxIndex whose plain sum equals HledanyR.
+    ''' Lists every unordered triple from indexes 0..MaxIndex whose sum, rounded to PresnostHledani
+    ''' decimals, equals HledanyR.
     ''' MaxIndex must be below the list's item count, or Items.Item throws. Tab = 1 uses
     ''' List2/Progress1/InputBox2/Stop1/List3; any other value uses the 1xx controls. Both share
     ''' Timer1 and StopHledani.
@@ -41,9 +42,7 @@ Partial Public Class Ostatni_Hledani
                             ' Leaving early keeps the rows already added to List3.
                             If StopHledani = 1 Then Stop1.Enabled = False : Timer1.Enabled = False : Exit Sub
                         End If
-                        RCelk = R1 + R2 + R3
-                        ' Exact Double equality with no rounding. Only sums that hit HledanyR
-                        ' exactly are listed, so their deviation always rounds to 0 %.
+                        RCelk = Math.Round(R1 + R2 + R3, PresnostHledani)
                         If HledanyR = RCelk Then
                             Dim NewR As Double
                             NewR = R1 + R2 + R3
@@ -110,7 +109,7 @@ Partial Public Class Ostatni_Hledani
                             Application.DoEvents()
                             If StopHledani = 1 Then Stop101.Enabled = False : Timer1.Enabled = False : Exit Sub
                         End If
-                        RCelk = R1 + R2 + R3
+                        RCelk = Math.Round(R1 + R2 + R3, PresnostHledani)
                         If HledanyR = RCelk Then
                             Dim NewR As Double
                             NewR = R1 + R2 + R3

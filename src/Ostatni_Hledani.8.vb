@@ -60,10 +60,7 @@ Partial Public Class Ostatni_Hledani
                                 End If
                             End If
 
-                            ' A series hit needs the raw Double sum to equal HledanyR exactly,
-                            ' with no rounding. A target that differs from the sum only in binary
-                            ' representation never matches, just as 0.1 + 0.2 is not equal to 0.3.
-                            RealRezistor = i1 + i2 + i3 + i4
+                            RealRezistor = Math.Round(i1 + i2 + i3 + i4, PresnostHledani)
                             If HledanyR = RealRezistor Then
                                 VSR = i1 + i2 + i3 + i4
                                 i1PredJednotka = 4
@@ -183,7 +180,7 @@ Partial Public Class Ostatni_Hledani
                                 End If
                             End If
 
-                            RealRezistor = i1 + i2 + i3 + i4
+                            RealRezistor = Math.Round(i1 + i2 + i3 + i4, PresnostHledani)
                             If HledanyR = RealRezistor Then
                                 VSR = i1 + i2 + i3 + i4
                                 i1PredJednotka = 4
@@ -567,7 +564,7 @@ Partial Public Class Ostatni_Hledani
                             End If
 
                             VSR = R(0) + R(1) + R(2) + R(3) + R(4)
-                            If HledanyR = VSR Then
+                            If HledanyR = Math.Round(VSR, PresnostHledani) Then
                                 Prevod = String.Empty
                                 ' Jednotlivé rezistory a nakonec jejich součet, každý převedený
                                 ' jako v CtyriRezistorySerial (4 = Ω, 5 = KΩ, jinak MΩ).

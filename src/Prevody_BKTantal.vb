@@ -117,7 +117,7 @@ Public Class Prevody_BKTantal
         InputBox9.Popis.Text = Translate(Prevody & "MaximumU", "Maximální napětí")
         InputBox9.Vysledek.Text = String.Empty : InputBox9.Jednotka.Text = "V"
 
-        TabPage1.Text = Translate([Global] & "Node021", "Barevný kód diskových konenzátorů Tesla")
+        TabPage1.Text = Translate([Global] & "Node021", "Barevný kód tantalových kondenzátorů")
 
         GroupBox2.Text = Translate([Global] & "Group03", "Zadání")
         GroupBox3.Text = Translate([Global] & "Group04", "Výsledek")

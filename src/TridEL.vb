@@ -50,9 +50,8 @@ Class TridOdchylku
       Dim Prvek As ListViewItem = CType(o1, ListViewItem)
       Dim PorovnavanyPrvek As ListViewItem = CType(o2, ListViewItem)
 
-      ' Index 3 is the fourth column, so every row needs at least four subitems.
-      If Prvek.SubItems(3).ToString().ToUpper() > PorovnavanyPrvek.SubItems(3).ToString().ToUpper() Then Return 1
-      If Prvek.SubItems(3).ToString().ToUpper() < PorovnavanyPrvek.SubItems(3).ToString().ToUpper() Then Return -1
-      Return 0
+      ' Index 3 is the fourth column, the deviation ("5 %"), so every row needs at least four
+      ' subitems. Rows are ordered by its value, smallest first.
+      Return CDbl(Prvek.SubItems(3).Text.TrimEnd("%"c)).CompareTo(CDbl(PorovnavanyPrvek.SubItems(3).Text.TrimEnd("%"c)))
    End Function
 End Class

@@ -137,6 +137,7 @@ Partial Public Class Veliciny_Indukce
         InputBox202.PopisVyber.Visible = True
         For Each Vystup As InputBox In New InputBox() {InputBox5, InputBox6, InputBox106, InputBox107, InputBox204}
             Vystup.Popis.Visible = True
+            Vystup.Vysledek.Text = String.Empty
             Vystup.Vysledek.Visible = True
             Vystup.Jednotka.Visible = True
         Next
@@ -153,6 +154,13 @@ Partial Public Class Veliciny_Indukce
         If ReadSetting("Setting\Veliciny_Indukce", "Action") = "2" Then RadioButton2.Checked = True Else RadioButton1.Checked = True
         If ReadSetting("Setting\Veliciny_Indukce", "Action2") = "2" Then RadioButton102.Checked = True Else RadioButton101.Checked = True
         If ReadSetting("Setting\Veliciny_Indukce", "Action3") = "2" Then RadioButton202.Checked = True Else RadioButton201.Checked = True
+
+        ' The input groups are fitted to their fields and no longer stretch with the scrolling tab, as
+        ' on Veliciny_UIR, so that RadioSet places the coil picture right beside them.
+        GroupBox2.Anchor = AnchorStyles.Top Or AnchorStyles.Left
+        GroupBox2.Width = InputBox1.Left + InputBox1.Width + 10
+        GroupBox102.Anchor = AnchorStyles.Top Or AnchorStyles.Left
+        GroupBox102.Width = InputBox101.Left + InputBox101.Width + 10
 
         RadioSet()
     End Sub

@@ -93,6 +93,7 @@ Public Class Veliciny_Utlum
 
         ElseIf Not CheckBox3.Checked Then
             InputBox1.Popis.Text = Translate(json & "Check03", "Zesílení/zeslabení")
+            InputBox1.Jednotka.Text = String.Empty
             InputBox1.Jednotka.Visible = False
             InputBox1.JednotkaCombo.Visible = False
 

@@ -61,10 +61,7 @@ Partial Public Class Zapojeni_Delice
                     ' Vin = Vout / (R2 / (R1 + R2)). For example, 5 V out with R1 = R2 = 10 kΩ
                     ' gives 5 / 0.5 = 10 V.
                     Vysledky(0) = InputBox1.TextBox.Text / (R(1) / (R(0) + R(1)))
-                    ' Format returns text, which is turned back into a number for this comparison.
-                    ' So a result that rounds to zero at the Desetiny precision is rejected along
-                    ' with negative ones.
-                    If Format(Vysledky(0), Desetiny) <= 0 Then
+                    If Vysledky(0) <= 0 Then
                         MessageBox.Show(Translate(t & "Err0101", "Dělič nelze sestrojit") & "." & vbNewLine & _
                         Translate(t & "Err0102", "Změň hodnoty rezistorů") & ".", Translate(tr & "Err", "Chyba"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         InputBox2.Focus()
@@ -124,7 +121,7 @@ Partial Public Class Zapojeni_Delice
                     ' Vout = Vin * R2 / (R1 + R2). For example, 12 V with R1 = 14 kΩ and R2 = 10
                     ' kΩ gives 12 * 10 / 24 = 5 V.
                     Vysledky(0) = (R(1) / (R(0) + R(1))) * InputBox1.TextBox.Text
-                    If Format(Vysledky(0), Desetiny) <= 0 Then
+                    If Vysledky(0) <= 0 Then
                         MessageBox.Show(Translate(t & "Err0101", "Dělič nelze sestrojit") & "." & vbNewLine & _
                         Translate(t & "Err0102", "Změň hodnoty rezistorů") & ".", Translate(tr & "Err", "Chyba"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         InputBox2.Focus()
@@ -184,7 +181,7 @@ Partial Public Class Zapojeni_Delice
                     ' R1 = R2 * (Vin - Vout) / Vout. For example, 12 V in, 5 V out and R2 = 10 kΩ
                     ' give 10000 * 7 / 5 = 14000 Ω.
                     Vysledky(0) = R(0) * (InputBox1.TextBox.Text - InputBox2.TextBox.Text) / InputBox2.TextBox.Text
-                    If Format(Vysledky(0), Desetiny) <= 0 Then
+                    If Vysledky(0) <= 0 Then
                         MessageBox.Show(Translate(t & "Err0101", "Dělič nelze sestrojit") & "." & vbNewLine & _
                         Translate(t & "Err0103", "Změň hodnotu rezistoru") & " R2.", Translate(tr & "Err", "Chyba"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         InputBox3.Focus()
@@ -253,7 +250,7 @@ Partial Public Class Zapojeni_Delice
                     ' give 14000 / 7 * 5 = 10000 Ω. The equality check above keeps the divisor
                     ' non-zero.
                     Vysledky(0) = R(0) / (InputBox1.TextBox.Text - InputBox2.TextBox.Text) * InputBox2.TextBox.Text
-                    If Format(Vysledky(0), Desetiny) <= 0 Then
+                    If Vysledky(0) <= 0 Then
                         MessageBox.Show(Translate(t & "Err0101", "Dělič nelze sestrojit") & "." & vbNewLine & _
                         Translate(t & "Err0103", "Změň hodnotu rezistoru") & " R1.", Translate(tr & "Err", "Chyba"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         InputBox3.Focus()
@@ -352,7 +349,7 @@ Partial Public Class Zapojeni_Delice
                     ' drop across R1. For example, 5 V out, R1 = R2 = 10 kΩ and I = 0.1 mA give 10
                     ' + 1 = 11 V.
                     Vysledky(0) = InputBox101.TextBox.Text * ((R(0) + R(1)) / R(1)) + R(0) * R(2)
-                    If Format(Vysledky(0), Desetiny) <= 0 Then
+                    If Vysledky(0) <= 0 Then
                         MessageBox.Show(Translate(t & "Err0101", "Dělič nelze sestrojit") & "." & vbNewLine & _
                         Translate(t & "Err0102", "Změň hodnoty rezistorů") & ".", Translate(tr & "Err", "Chyba"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         InputBox102.Focus()
@@ -412,7 +409,7 @@ Partial Public Class Zapojeni_Delice
                     ' Vout = R2 * (Vin - R1 * I) / (R1 + R2). For example, 11 V with R1 = R2 = 10
                     ' kΩ and 0.1 mA gives 10000 * 10 / 20000 = 5 V.
                     Vysledky(0) = (R(1) * (InputBox101.TextBox.Text - R(0) * R(2))) / (R(0) + R(1))
-                    If Format(Vysledky(0), Desetiny) <= 0 Then
+                    If Vysledky(0) <= 0 Then
                         MessageBox.Show(Translate(t & "Err0101", "Dělič nelze sestrojit") & "." & vbNewLine & _
                         Translate(t & "Err0102", "Změň hodnoty rezistorů") & ".", Translate(tr & "Err", "Chyba"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         InputBox102.Focus()
@@ -476,7 +473,7 @@ Partial Public Class Zapojeni_Delice
                     ' converts the text to a number, so + here is an addition. For example, 11 V
                     ' in, 5 V out, R2 = 10 kΩ and 0.1 mA give 10000 * 6 / 6 = 10000 Ω.
                     Vysledky(0) = R(0) * ((InputBox101.TextBox.Text - InputBox102.TextBox.Text) / (InputBox102.TextBox.Text + R(0) * R(1)))
-                    If Format(Vysledky(0), Desetiny) <= 0 Then
+                    If Vysledky(0) <= 0 Then
                         MessageBox.Show(Translate(t & "Err0101", "Dělič nelze sestrojit") & "." & vbNewLine & _
                         Translate(t & "Err0103", "Změň hodnotu rezistoru") & " R2.", Translate(tr & "Err", "Chyba"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         InputBox103.Focus()
@@ -550,7 +547,7 @@ Partial Public Class Zapojeni_Delice
 
 
                     Vysledky(0) = (InputBox102.TextBox.Text * R(0)) / (InputBox101.TextBox.Text - InputBox102.TextBox.Text - R(0) * R(1))
-                    If Format(Vysledky(0), Desetiny) <= 0 Then
+                    If Vysledky(0) <= 0 Then
                         MessageBox.Show(Translate(t & "Err0101", "Dělič nelze sestrojit") & "." & vbNewLine & _
                         Translate(t & "Err0103", "Změň hodnotu rezistoru") & " R1.", Translate(tr & "Err", "Chyba"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         InputBox103.Focus()
@@ -631,7 +628,7 @@ Partial Public Class Zapojeni_Delice
                     ' = R2 = 10 kΩ give (11 - 10) / 10000 = 0.0001 A. Zero or less means the
                     ' unloaded output does not exceed the requested Vout, so no load current fits.
                     Vysledky(0) = (InputBox101.TextBox.Text - InputBox102.TextBox.Text * ((R(0) + R(1)) / R(1))) / R(0)
-                    If Format(Vysledky(0), Desetiny) <= 0 Then
+                    If Vysledky(0) <= 0 Then
                         MessageBox.Show(Translate(t & "Err0101", "Dělič nelze sestrojit") & "." & vbNewLine & _
                         Translate(t & "Err0102", "Změň hodnoty rezistorů") & ".", Translate(tr & "Err", "Chyba"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         InputBox103.Focus()

@@ -338,6 +338,8 @@ Partial Public Class Zapojeni_Usmernovace
 
         End If
         '-----------------------------------------------------------------------------------------------------------
+        ' Row 9 holds the filter capacitor with the filter on, otherwise the fuse.
+        For T As Integer = 0 To 3 : Pole(T, 9).Jednotka.Text = IIf(CType(Prvek("CheckBox", T, 1), CheckBox).Checked, "μF", "A") : Next
     End Sub
 
     'Kontrola

@@ -80,12 +80,10 @@ Partial Public Class Zapojeni_Usmernovace
             Pole(T, 8).Vysledek.Text = Format(P, Desetiny)
             If Filtr Then
                 Pole(T, 9).Vysledek.Text = Format(I / (Zvlneni(T) * 0.1 * U) * 1000000, Desetiny)
-                Pole(T, 9).Jednotka.Text = "μF"
                 Pole(T, 10).Vysledek.Text = Format(Vrchol, Desetiny)
                 Pole(T, 11).Vysledek.Text = Format(P / Up, Desetiny)
             Else
                 Pole(T, 9).Vysledek.Text = Format(P / Up, Desetiny)
-                Pole(T, 9).Jednotka.Text = "A"
             End If
         Catch ex As Exception
             StandardChyba()
@@ -108,6 +106,7 @@ Partial Public Class Zapojeni_Usmernovace
                     .Popis.Visible = True
                     .TextBox.Visible = (Cislo <= 4)
                     .Vysledek.Visible = (Cislo > 4)
+                    .Vysledek.Text = String.Empty
                     .Jednotka.Visible = (Cislo <> 3)
                     .JednotkaCombo.Visible = (Cislo = 3)
                     .Jednotka.Text = Choose(Cislo, "V", "V", "", "%", "V", "V", "A", "VA", "A", "V", "A")

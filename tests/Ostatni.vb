@@ -74,6 +74,28 @@ Public Class Hledani
         Assert.Contains("1.2 KΩ+1.2 KΩ|Paralelní kombinace|600 Ω|40 %", Radky(f.List1))
     End Sub
 
+    Private Function Hledej(ByVal Hodnota As String, ByVal Jednotka As Integer) As Ostatni_Hledani
+        Dim f As Ostatni_Hledani = Otevri("Node052")
+        f.TabControl1.SelectTab(0)
+        f.InputBox1.JednotkaCombo.SelectedIndex = Jednotka
+        Zadej(f.InputBox1, Hodnota)
+        Vypocti()
+        Return f
+    End Function
+
+    ''' <summary>Sériové součty se zaokrouhlují na přesnost zadání jako paralelní: 1,1 + 2,2 je 3,3 (E24).</summary>
+    <Fact>
+    Public Sub Automaticky_3_3_Ohm_najde_seriove_1_1_a_2_2()
+        Assert.Contains("1.1 Ω+2.2 Ω|Sériová kombinace|3.3 Ω|0 %", Radky(Hledej("3.3", 0).List1))
+    End Sub
+
+    <Fact>
+    Public Sub Vysledky_jsou_serazene_podle_odchylky_od_nejmensi()
+        Dim Odchylky As List(Of Double) = Hledej("2", 1).List1.Items.Cast(Of ListViewItem)().Select(Function(i) Double.Parse(i.SubItems(3).Text.Split(" "c)(0), Globalization.CultureInfo.InvariantCulture)).ToList()
+        Assert.InRange(Odchylky.Count, 10, 1000)
+        Assert.Equal(Odchylky.OrderBy(Function(o) o), Odchylky)
+    End Sub
+
     <Fact>
     Public Sub Rucne_pet_rezistoru_seriove()
         Dim f As Ostatni_Hledani = Otevri("Node052")

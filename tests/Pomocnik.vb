@@ -107,6 +107,25 @@ Public MustInherit Class ZaAktivaci
     Protected Function Vysledek(ByVal Box As InputBox) As String
         Return Box.Vysledek.Text & " " & Box.Jednotka.Text
     End Function
+
+    ''' <summary>Stiskne Tisk hlavního okna; vrátí text nového PDF z tiskárny PDF (cups-pdf), "" když žádné nevznikne.</summary>
+    Protected Function Vytiskni() As String
+        Dim Slozka As String = Environment.GetEnvironmentVariable("PDF_OUT")
+        Dim Pred As String() = IO.Directory.GetFiles(Slozka, "*.pdf")
+        m.toolTisk.PerformClick()
+        For i As Integer = 1 To 150
+            Threading.Thread.Sleep(200)
+            Dim Soubor As String = IO.Directory.GetFiles(Slozka, "*.pdf").FirstOrDefault(Function(s) Not Pred.Contains(s))
+            If Soubor IsNot Nothing Then
+                Threading.Thread.Sleep(500)
+                Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & Soubor & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim Text As String = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                Return Text
+            End If
+        Next
+        Return ""
+    End Function
 End Class
 
 ''' <summary>

@@ -91,4 +91,10 @@ Public Class Prevody
         Assert.Equal("6,3 V", Vysledek(f.InputBox9))
     End Sub
 
+    <Fact>
+    Public Sub Tantal_zalozka_nese_nazev_stranky()
+        Dim f As Prevody_BKTantal = Otevri("Node021")
+        Assert.Equal("Barevný kód tantalových kondenzátorů", f.TabPage1.Text)
+    End Sub
+
 End Class

@@ -7,8 +7,9 @@ Imports System.IO
 <Collection("Okno")>
 Public Class Spusteni
 
-    Private Const Start As String = "mono EasyElectro.exe >/dev/null 2>&1 & sleep 14; xdotool mousemove 476 248 click 1; sleep 3; "
-    Private Const Konec As String = "xdotool mousemove 42 14 click 1; sleep 1; xdotool mousemove 60 90 click 1; sleep 5; "
+    ' setsid: program (i ten, který spustí restart) má vlastní skupinu procesů P; test ukončí jen ji.
+    Private Const Start As String = "setsid mono EasyElectro.exe >/dev/null 2>&1 & P=$!; sleep 14; xdotool mousemove 415 217 click 1; sleep 3; "
+    Private Const Konec As String = "xdotool mousemove 42 14 click 1; sleep 1; xdotool mousemove 60 82 click 1; sleep 5; "
 
     ''' <summary>Spustí příkazy v novém displeji a profilu (HOME); vrátí jejich výstup.</summary>
     Private Function Spust(ByVal Home As String, ByVal Prikazy As String) As String
@@ -33,7 +34,7 @@ Public Class Spusteni
     <Fact>
     Public Sub Konec_ulozi_strom_a_dalsi_start_ho_obnovi()
         Dim Home As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
-        Spust(Home, Start & "xdotool mousemove 11 74 click 1; sleep 1; " & Konec)
+        Spust(Home, Start & "xdotool mousemove 11 65 click 1; sleep 1; " & Konec)
         Assert.Equal({"Tabulky"}, Strom(Home))
         Spust(Home, Start & Konec)
         Assert.Equal({"Tabulky"}, Strom(Home))
@@ -45,9 +46,9 @@ Public Class Spusteni
     Public Sub Anglictina_restartuje_program_v_anglictine()
         Dim Home As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
         Dim Vystup As String = Spust(Home, Start &
-            "xdotool mousemove 195 14 click 1; sleep 1; xdotool mousemove 230 90; sleep 1; xdotool mousemove 463 92; sleep 0.5; " &
-            "xdotool mousemove 463 136 click 1; sleep 2; xdotool mousemove 640 524 click 1; sleep 18; " &
-            "xdotool search --name 'EasyElectro - Days left to activate'; pkill -f EasyElectro.exe")
+            "xdotool mousemove 180 11 click 1; sleep 1; xdotool mousemove 210 85; sleep 1; xdotool mousemove 420 87; sleep 0.5; " &
+            "xdotool mousemove 428 131 click 1; sleep 2; xdotool mousemove 640 524 click 1; sleep 18; " &
+            "xdotool search --name 'EasyElectro - Days left to activate'; kill -- -$P")
         Assert.NotEqual("", Vystup.Trim())
         Assert.Equal("en", Nastaveni(Home, "easyelectro", "UI"))
     End Sub

@@ -32,22 +32,20 @@ Public Class Tabulky
     ''' <summary>Tisk z hlavního okna na tiskárnu PDF (cups-pdf): soubor s celou tabulkou.</summary>
     <Fact>
     Public Sub Tisk_recke_abecedy_vytiskne_vsechny_radky()
-        Dim Slozka As String = Environment.GetEnvironmentVariable("PDF_OUT")
-        Dim Pred As String() = IO.Directory.GetFiles(Slozka, "*.pdf")
         Dim f As Tabulky_Recka = Otevri("Node056")
-        m.toolTisk.PerformClick()
-        Dim Soubor As String = Nothing
-        For i As Integer = 1 To 300
-            Threading.Thread.Sleep(200)
-            Soubor = IO.Directory.GetFiles(Slozka, "*.pdf").FirstOrDefault(Function(s) Not Pred.Contains(s))
-            If Soubor IsNot Nothing Then Exit For
-        Next
-        Assert.NotNull(Soubor)
-        Threading.Thread.Sleep(500)
-        Dim Text As String = PdfText(Soubor)
+        Dim Text As String = Vytiskni()
         Assert.Contains("Řecká abeceda", Text)
         Assert.Contains("Alfa", Text)
         Assert.Contains("Ómega", Text)
+    End Sub
+
+    ''' <summary>Náhled nechá dokumentu stránky jeho vlastní tisk: tisk po náhledu vytiskne.</summary>
+    <Fact>
+    Public Sub Tisk_po_nahledu_vytiskne()
+        Dim f As Tabulky_Nasobky = Otevri("Node055")
+        Odpovidat(DialogResult.Cancel, Sub(d) d.Refresh())
+        m.mnuNahled.PerformClick()
+        Assert.Contains("Násobky", Vytiskni())
     End Sub
 
     <Fact>
@@ -60,12 +58,5 @@ Public Class Tabulky
         Assert.Equal(2, Dialogy.Count)
         Assert.All(Dialogy, Sub(d) Assert.Contains("Funkce je dostupná pouze v aktivované verzi", d))
     End Sub
-
-    Private Function PdfText(ByVal Soubor As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & Soubor & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim Text As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return Text
-    End Function
 
 End Class

@@ -40,6 +40,18 @@ Public Class Veliciny
         Assert.Equal("500 W", Vysledek(f.InputBox3))
     End Sub
 
+    ''' <summary>Výchozí cena za kWh (4,30) se čte zpět správně i tam, kde je desetinnou čárkou tečka.</summary>
+    <Fact>
+    Public Sub Naklady_1000W_hodinu_denne_za_vychozi_cenu_4_30()
+        Dim f As Veliciny_Prace = Otevri("Node024")
+        f.TabControl1.SelectTab(1)
+        f.InputBox101.JednotkaCombo.SelectedIndex = 0
+        Zadej(f.InputBox101, "1000")
+        Zadej(f.InputBox102, "1")
+        Vypocti()
+        Assert.Equal("4.3 Kč", Vysledek(f.InputBox104))
+    End Sub
+
     <Fact>
     Public Sub Energie_kondenzatoru_1uF_pri_10V_je_50uWs()
         Dim f As Veliciny_Energie = Otevri("Node025")
@@ -72,6 +84,33 @@ Public Class Veliciny
         Vypocti()
         Assert.Equal("10", f.InputBox3.Vysledek.Text)
         Assert.Equal("100 mW", Vysledek(f.InputBox4))
+    End Sub
+
+    ''' <summary>Zesílení nemá jednotku: stránka otevřená znovu v tomto režimu ho tak i vytiskne.</summary>
+    <Fact>
+    Public Sub Zesileni_se_tiskne_bez_jednotky()
+        Dim f As Veliciny_Utlum = Otevri("Node037")
+        f.CheckBox3.Checked = False
+        f.Close()
+        f = Otevri("Node037")
+        Zadej(f.InputBox1, "10")
+        Vypocti()
+        Assert.Matches(New Text.RegularExpressions.Regex("^Zesílení/zeslabení:\s+10\s*$", Text.RegularExpressions.RegexOptions.Multiline), Vytiskni())
+    End Sub
+
+    ''' <summary>Nově otevřená stránka nemá na žádné záložce výsledky; obrázek cívky stojí vedle zadání i po změnách neznámé.</summary>
+    <Fact>
+    Public Sub Indukcnost_pred_vypoctem_bez_vysledku_a_obrazek_vedle_zadani()
+        Otevri("Node027").Close()
+        Dim f As Veliciny_Indukce = Otevri("Node027")
+        Assert.Equal("", String.Concat(f.InputBox5.Vysledek.Text, f.InputBox6.Vysledek.Text, f.InputBox106.Vysledek.Text, f.InputBox107.Vysledek.Text, f.InputBox204.Vysledek.Text))
+        f.TabControl1.SelectTab(0)
+        For Each r As RadioButton In {f.RadioButton2, f.RadioButton1, f.RadioButton2, f.RadioButton1}
+            r.Checked = True
+            Application.DoEvents()
+            Assert.Equal(f.GroupBox2.Right + 10, f.PictureBox1.Left)
+            Assert.InRange(f.PictureBox1.Left, 0, f.TabPage1.ClientSize.Width)
+        Next
     End Sub
 
     <Fact>

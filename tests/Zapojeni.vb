@@ -18,6 +18,23 @@ Public Class Zapojeni
         Assert.Equal("32 mW", Vysledek(f.InputBox6))
     End Sub
 
+    ''' <summary>Proud zátěže 0,1 mA dává zaokrouhlený text 0; dělič přesto jde sestrojit.</summary>
+    <Fact>
+    Public Sub Zatizeny_delic_11V_na_5V_z_10k_a_10k_dava_proud_0_1mA()
+        Dim f As Zapojeni_Delice = Otevri("Node040")
+        f.TabControl1.SelectTab(1)
+        f.RadioButton105.Checked = True
+        f.InputBox103.JednotkaCombo.SelectedIndex = 1
+        f.InputBox104.JednotkaCombo.SelectedIndex = 1
+        Zadej(f.InputBox101, "11")
+        Zadej(f.InputBox102, "5")
+        Zadej(f.InputBox103, "10")
+        Zadej(f.InputBox104, "10")
+        Vypocti()
+        Assert.Empty(Dialogy)
+        Assert.Equal("0.1 mA", Vysledek(f.InputBox105))
+    End Sub
+
     <Fact>
     Public Sub Nasobic_dvou_stupnu()
         Dim f As Zapojeni_Nasobic = Otevri("Node041")
@@ -68,6 +85,24 @@ Public Class Zapojeni
         Assert.Equal("6505.943 μF", Vysledek(f.InputBox209))
         Assert.Equal("15.371 V", Vysledek(f.InputBox210))
         Assert.Equal("0.072 A", Vysledek(f.InputBox211))
+    End Sub
+
+    ''' <summary>Nově otevřená stránka nemá na žádné záložce výsledky; řádek 9 nese jednotku zvolené součásti.</summary>
+    <Fact>
+    Public Sub Usmernovac_pred_vypoctem_bez_vysledku_a_s_jednotkou_radku_9()
+        Otevri("Node045").Close()
+        Dim f As Zapojeni_Usmernovace = Otevri("Node045")
+        For T As Integer = 0 To 3
+            For Radek As Integer = 5 To 11
+                Assert.Equal("", CType(f.Controls.Find("InputBox" & (T * 100 + Radek), True)(0), InputBox).Vysledek.Text)
+            Next
+        Next
+        f.TabControl1.SelectTab(1)
+        If Not f.CheckBox101.Checked Then Klik(f.CheckBox101)
+        Assert.Equal("μF", f.InputBox109.Jednotka.Text)
+        Klik(f.CheckBox101)
+        If Not f.CheckBox102.Checked Then Klik(f.CheckBox102)
+        Assert.Equal("A", f.InputBox109.Jednotka.Text)
     End Sub
 
 End Class
