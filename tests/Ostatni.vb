@@ -74,25 +74,30 @@ Public Class Hledani
         Assert.Contains("1.2 KΩ+1.2 KΩ|Paralelní kombinace|600 Ω|40 %", Radky(f.List1))
     End Sub
 
-    Private Function Hledej(ByVal Hodnota As String, ByVal Jednotka As Integer) As Ostatni_Hledani
+    ''' <summary>Ruční hledání sériové kombinace (Počet 0 = dva rezistory) z řady (Rada 3 = E24); vrátí řádky výsledku.</summary>
+    Private Function Seriove(ByVal Hodnota As String, ByVal Rada As Integer, ByVal Pocet As Integer) As List(Of String)
         Dim f As Ostatni_Hledani = Otevri("Node052")
-        f.TabControl1.SelectTab(0)
-        f.InputBox1.JednotkaCombo.SelectedIndex = Jednotka
-        Zadej(f.InputBox1, Hodnota)
+        f.TabControl1.SelectTab(1)
+        f.InputBox101.JednotkaCombo.SelectedIndex = 0
+        f.InputBox102.PopisVyber.SelectedIndex = 1
+        f.InputBox103.PopisVyber.SelectedIndex = Rada
+        f.InputBox104.PopisVyber.SelectedIndex = Pocet
+        Zadej(f.InputBox101, Hodnota)
         Vypocti()
-        Return f
+        Return Radky(f.List101)
     End Function
 
     ''' <summary>Sériové součty se zaokrouhlují na přesnost zadání jako paralelní: 1,1 + 2,2 je 3,3 (E24).</summary>
     <Fact>
-    Public Sub Automaticky_3_3_Ohm_najde_seriove_1_1_a_2_2()
-        Assert.Contains("1.1 Ω+2.2 Ω|Sériová kombinace|3.3 Ω|0 %", Radky(Hledej("3.3", 0).List1))
+    Public Sub Seriove_3_3_Ohm_najde_1_1_a_2_2()
+        Assert.Contains("1.1 Ω+2.2 Ω|Sériová kombinace|3.3 Ω|0 %", Seriove("3.3", 3, 0))
     End Sub
 
+    ''' <summary>3 Ω na celé ohmy: odchylky 0 až přes 10 %, seřazené podle hodnoty, od nejmenší.</summary>
     <Fact>
     Public Sub Vysledky_jsou_serazene_podle_odchylky_od_nejmensi()
-        Dim Odchylky As List(Of Double) = Hledej("2", 1).List1.Items.Cast(Of ListViewItem)().Select(Function(i) Double.Parse(i.SubItems(3).Text.Split(" "c)(0), Globalization.CultureInfo.InvariantCulture)).ToList()
-        Assert.InRange(Odchylky.Count, 10, 1000)
+        Dim Odchylky As List(Of Double) = Seriove("3", 3, 0).Select(Function(r) Double.Parse(r.Split("|"c)(3).Split(" "c)(0), Globalization.CultureInfo.InvariantCulture)).ToList()
+        Assert.InRange(Odchylky.Max(), 10, 100)
         Assert.Equal(Odchylky.OrderBy(Function(o) o), Odchylky)
     End Sub
 
