@@ -103,16 +103,8 @@ Public Class Hledani
 
     <Fact>
     Public Sub Rucne_pet_rezistoru_seriove()
-        Dim f As Ostatni_Hledani = Otevri("Node052")
-        f.TabControl1.SelectTab(1)
-        f.InputBox101.JednotkaCombo.SelectedIndex = 0
-        f.InputBox102.PopisVyber.SelectedIndex = 1
-        f.InputBox103.PopisVyber.SelectedIndex = 0
-        f.InputBox104.PopisVyber.SelectedIndex = 3
-        Zadej(f.InputBox101, "5")
-        Vypocti()
-        Assert.Equal({"1 Ω+1 Ω+1 Ω+1 Ω+1 Ω|Sériová kombinace|5 Ω|0 %"}, Radky(f.List101).Take(1))
-        Assert.False(f.Stop101.Enabled)
+        Assert.Equal({"1 Ω+1 Ω+1 Ω+1 Ω+1 Ω|Sériová kombinace|5 Ω|0 %"}, Seriove("5", 0, 3).Take(1))
+        Assert.False(CType(Otevri("Node052"), Ostatni_Hledani).Stop101.Enabled)
     End Sub
 
     <Fact>

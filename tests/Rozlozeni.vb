@@ -1,6 +1,5 @@
 <Collection("Okno")>
 Public Class Rozlozeni
-    Inherits ZaAktivaci
 
     ''' <summary>
     ''' Pod nastavením písma programu (fonts.conf) se každý řádek stránek s výpočty vejde do svého
