@@ -162,9 +162,10 @@ Partial Public Class MDIEasyElectro
             Dim binaryFormatter As BinaryFormatter = New BinaryFormatter
 
             Try
-                Dim fileStream As System.IO.FileStream = New System.IO.FileStream(UserAppPath & "\Tree.cfg", System.IO.FileMode.Open)
-                TreeList.Items.AddRange(binaryFormatter.Deserialize(fileStream).ToArray(GetType(ListViewItem)))
-                fileStream.Close()
+                Using fileStream As System.IO.FileStream = New System.IO.FileStream(UserAppPath & "\Tree.cfg", System.IO.FileMode.Open)
+                    TreeList.Items.AddRange(binaryFormatter.Deserialize(fileStream).ToArray(GetType(ListViewItem)))
+                    fileStream.Close()
+                End Using
 
             Catch
             End Try
