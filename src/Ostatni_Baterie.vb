@@ -716,6 +716,7 @@ Public Class Ostatni_Baterie
         Dim myPen As Pen
         myPen = New Pen(Color.Black, 3)
         e.Graphics.DrawLine(myPen, rc.Left, rc.Top + Me.ModulIcon.Height + 5, rc.Width + rc.Left, rc.Top + Me.ModulIcon.Height + 5)
+        myPen.Dispose()
         ' Content starts 25 units below the rule, which is drawn 5 units under the icon.
         Y = rc.Top + Me.ModulIcon.Height + 30
 
@@ -753,6 +754,7 @@ Public Class Ostatni_Baterie
         ' The footer rule sits 28 units above the bottom margin, and the footer text 22 units
         ' above it.
         e.Graphics.DrawLine(myPen, rc.Left, rc.Top + rc.Height - 28, rc.Width + rc.Left, rc.Top + rc.Height - 28)
+        myPen.Dispose()
         Dim textSize As SizeF = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, rc.Width)
         e.Graphics.DrawString(AppProductName & " " & AppVerze, _
                               itemFont, Brushes.Black, _
