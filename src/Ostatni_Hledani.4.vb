@@ -280,10 +280,12 @@ Partial Public Class Ostatni_Hledani
         Me.W3 = CInt(Me.List1.Columns(2).Width * 1.4 + Korekce)
         Me.W4 = CInt(Me.List1.Columns(3).Width * 1.4 + Korekce)
 
-        Me.W101 = CInt(Me.List1.Columns(0).Width * 1.4 + Korekce)
-        Me.W102 = CInt(Me.List1.Columns(1).Width * 1.4 + Korekce)
-        Me.W103 = CInt(Me.List1.Columns(2).Width * 1.4 + Korekce)
-        Me.W104 = CInt(Me.List1.Columns(3).Width * 1.4 + Korekce)
+        Me.W101 = CInt(Me.List101.Columns(0).Width * 1.4 + Korekce)
+        Me.W102 = CInt(Me.List101.Columns(1).Width * 1.4 + Korekce)
+        Me.W103 = CInt(Me.List101.Columns(2).Width * 1.4 + Korekce)
+        Me.W104 = CInt(Me.List101.Columns(3).Width * 1.4 + Korekce)
+        ' The page handler prints either tab with W1 to W4, so the manual tab gives them its widths.
+        If TabControl1.SelectedTab.Name <> "TabPage1" Then Me.W1 = Me.W101 : Me.W2 = Me.W102 : Me.W3 = Me.W103 : Me.W4 = Me.W104
 
         Me.X0 = gs.Margins.Left   'X0 = Číslo
         Me.X01 = Me.X1
@@ -318,10 +320,11 @@ Partial Public Class Ostatni_Hledani
             Me.W3 = CInt(Me.List1.Columns(2).Width * 1.4 + Korekce)
             Me.W4 = CInt(Me.List1.Columns(3).Width * 1.4 + Korekce)
 
-            Me.W101 = CInt(Me.List1.Columns(0).Width * 1.4 + Korekce)
-            Me.W102 = CInt(Me.List1.Columns(1).Width * 1.4 + Korekce)
-            Me.W103 = CInt(Me.List1.Columns(2).Width * 1.4 + Korekce)
-            Me.W104 = CInt(Me.List1.Columns(3).Width * 1.4 + Korekce)
+            Me.W101 = CInt(Me.List101.Columns(0).Width * 1.4 + Korekce)
+            Me.W102 = CInt(Me.List101.Columns(1).Width * 1.4 + Korekce)
+            Me.W103 = CInt(Me.List101.Columns(2).Width * 1.4 + Korekce)
+            Me.W104 = CInt(Me.List101.Columns(3).Width * 1.4 + Korekce)
+            If TabControl1.SelectedTab.Name <> "TabPage1" Then Me.W1 = Me.W101 : Me.W2 = Me.W102 : Me.W3 = Me.W103 : Me.W4 = Me.W104
 
             Me.X0 = gs1.Margins.Left   'X0 = Číslo
             Me.X01 = Me.X1
