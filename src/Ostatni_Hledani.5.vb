@@ -24,6 +24,7 @@ Partial Public Class Ostatni_Hledani
         'zde se vykresluje přímka u ikony
         Dim p As New Pen(Color.Black, 3)
         e.Graphics.DrawLine(p, margins.Left, margins.Top + ModulIcon.Height + 5, margins.Width + margins.Left, margins.Top + ModulIcon.Height + 5)
+        p.Dispose()
         ' Y is rebuilt from the margins on every page, so the table on each page starts 30 below
         ' the icon, under the rule drawn 5 below it.
         Y = margins.Top + ModulIcon.Height + 30
@@ -82,7 +83,7 @@ Partial Public Class Ostatni_Hledani
 
             Y += 20
             'zde se vykresluje caru přes nadpis tabulky
-            p = New Pen(Color.Black, 1)
+            p = Pens.Black
             ' The header rule ends at the right edge of the last printed column, X0 plus the
             ' widths of columns 0 to MaxColums, shortened by Korekce.
             If MaxColums = 0 Then
@@ -146,7 +147,7 @@ Partial Public Class Ostatni_Hledani
                         ' the top of every page.
                         X1 = PrintDocument1.DefaultPageSettings.Margins.Left 'vrácení se na začátek(vlevo nahoře)
                         'zde se vykresluje dole do překladu přímka
-                        p = New Pen(Color.Black, 1)
+                        p = Pens.Black
                         ' The footer is drawn inside the break branch as well, because Exit Sub
                         ' skips the footer drawn at the end of the handler.
                         e.Graphics.DrawLine(p, margins.Left, margins.Top + margins.Height - 28, margins.Width + margins.Left, margins.Top + margins.Height - 28)
@@ -206,7 +207,7 @@ Partial Public Class Ostatni_Hledani
                         e.HasMorePages = True
                         X1 = PrintDocument1.DefaultPageSettings.Margins.Left 'vrácení se na začátek(vlevo nahoře)
                         'zde se vykresluje dole do překladu přímka
-                        p = New Pen(Color.Black, 1)
+                        p = Pens.Black
                         e.Graphics.DrawLine(p, margins.Left, margins.Top + margins.Height - 28, margins.Width + margins.Left, margins.Top + margins.Height - 28)
                         'Zde se dole na stránce vypisuje procedure s logem programu v levé dolní části
                         Size = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, margins.Width)
@@ -269,7 +270,7 @@ Partial Public Class Ostatni_Hledani
 
             Y += 20
             'zde se vykresluje caru přes nadpis tabulky
-            p = New Pen(Color.Black, 1)
+            p = Pens.Black
             If MaxColums = 0 Then
                 e.Graphics.DrawLine(p, margins.Left, Y, X0 + W1 - Korekce, Y)
             ElseIf MaxColums = 1 Then
@@ -323,7 +324,7 @@ Partial Public Class Ostatni_Hledani
                         e.HasMorePages = True
                         X1 = PrintDocument1.DefaultPageSettings.Margins.Left 'vrácení se na začátek(vlevo nahoře)
                         'zde se vykresluje dole do překladu přímka
-                        p = New Pen(Color.Black, 1)
+                        p = Pens.Black
                         e.Graphics.DrawLine(p, margins.Left, margins.Top + margins.Height - 28, margins.Width + margins.Left, margins.Top + margins.Height - 28)
                         'Zde se dole na stránce vypisuje procedure s logem programu v levé dolní části
                         Size = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, margins.Width)
@@ -378,7 +379,7 @@ Partial Public Class Ostatni_Hledani
                         e.HasMorePages = True
                         X1 = PrintDocument1.DefaultPageSettings.Margins.Left 'vrácení se na začátek(vlevo nahoře)
                         'zde se vykresluje dole do překladu přímka
-                        p = New Pen(Color.Black, 1)
+                        p = Pens.Black
                         e.Graphics.DrawLine(p, margins.Left, margins.Top + margins.Height - 28, margins.Width + margins.Left, margins.Top + margins.Height - 28)
                         'Zde se dole na stránce vypisuje procedure s logem programu v levé dolní části
                         Size = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, margins.Width)
@@ -398,7 +399,7 @@ Partial Public Class Ostatni_Hledani
             End If
 
         End If
-        p = New Pen(Color.Black, 1)
+        p = Pens.Black
         'zde se vykresluje dole do překladu přímka
         e.Graphics.DrawLine(p, margins.Left, margins.Top + margins.Height - 28, margins.Width + margins.Left, margins.Top + margins.Height - 28)
         'Zde se dole na stránce vypisuje procedure s logem programu v levé dolní části
