@@ -570,6 +570,7 @@ Public Class Ostatni_Odstup
         ' cara
         Dim myPen As New Pen(Drawing.Color.Black, 3)
         e.Graphics.DrawLine(myPen, r.Left, r.Top + ModulIcon.Height + 5, r.Width + r.Left, r.Top + ModulIcon.Height + 5)
+        myPen.Dispose()
 
         Y = r.Top + ModulIcon.Height + 30
 
@@ -613,6 +614,7 @@ Public Class Ostatni_Odstup
         ' The footer rule sits 28 units above the bottom margin and its text 22 units above it, so
         ' both stay inside the margins.
         e.Graphics.DrawLine(myPen, r.Left, r.Top + r.Height - 28, r.Width + r.Left, r.Top + r.Height - 28)
+        myPen.Dispose()
 
         Dim tSize As SizeF = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, r.Width)
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, r.Left, r.Top + r.Height - 22)
