@@ -284,6 +284,7 @@ Public Class Ostatni_Otacky
 
         Dim pen As New Pen(Color.Black, 3)
         e.Graphics.DrawLine(pen, tbounds.Left, tbounds.Top + ModulIcon.Height + 5, tbounds.Width + tbounds.Left, tbounds.Top + ModulIcon.Height + 5)
+        pen.Dispose()
 
         ' Content starts 30 below the icon, which is 25 below the heading rule drawn 5 below the
         ' icon.
@@ -309,6 +310,7 @@ Public Class Ostatni_Otacky
         ' The footer rule sits 28 above the bottom margin, and the footer text at 22 sits 6 below
         ' the rule.
         e.Graphics.DrawLine(pen, tbounds.Left, tbounds.Top + tbounds.Height - 28, tbounds.Width + tbounds.Left, tbounds.Top + tbounds.Height - 28)
+        pen.Dispose()
 
         Dim StringSize As SizeF = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, tbounds.Width) 'Spodní listovací řádek
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, CType(tbounds.Left, Single), tbounds.Top + tbounds.Height - 22)
