@@ -1389,7 +1389,9 @@ Public Class Ostatni_Trafo
         e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
         e.Graphics.DrawString(TabControl1.SelectedTab.Text, tableFont, Brushes.Black, TableRectangle.Left + ModulIcon.Width + 5, TableRectangle.Top + (ModulIcon.Height / 2) - (tableFont.Height / 2))
         e.Graphics.DrawImage(ModulIcon.Image, New Rectangle(TableRectangle.Left, TableRectangle.Top, ModulIcon.Width, ModulIcon.Height))
-        e.Graphics.DrawLine(New Pen(Color.Black, 3), TableRectangle.Left, TableRectangle.Top + ModulIcon.Height + 5, TableRectangle.Width + TableRectangle.Left, TableRectangle.Top + ModulIcon.Height + 5)
+        Using TopPen As New Pen(Color.Black, 3)
+            e.Graphics.DrawLine(TopPen, TableRectangle.Left, TableRectangle.Top + ModulIcon.Height + 5, TableRectangle.Width + TableRectangle.Left, TableRectangle.Top + ModulIcon.Height + 5)
+        End Using
         ' The body starts 30 px below the icon; the heavy rule sits 5 px below it.
         Y = TableRectangle.Top + ModulIcon.Height + 30
 
@@ -1500,7 +1502,9 @@ Public Class Ostatni_Trafo
             e.Graphics.DrawString(InputBox110.Popis.Text & ":   " & InputBox110.Vysledek.Text & " " & InputBox110.Jednotka.Text, itemFont, Brushes.Black, X2, Y)
         End If
 
-        e.Graphics.DrawLine(New Pen(Color.Black, 1), TableRectangle.Left, TableRectangle.Top + TableRectangle.Height - 28, TableRectangle.Width + TableRectangle.Left, TableRectangle.Top + TableRectangle.Height - 28)
+        Using BottomPen As New Pen(Color.Black, 1)
+            e.Graphics.DrawLine(BottomPen, TableRectangle.Left, TableRectangle.Top + TableRectangle.Height - 28, TableRectangle.Width + TableRectangle.Left, TableRectangle.Top + TableRectangle.Height - 28)
+        End Using
 
         Dim SizeF As SizeF = e.Graphics.MeasureString(AppProductName + " " + AppVerze, itemFont, TableRectangle.Width)
         e.Graphics.DrawString(AppProductName + " " + AppVerze, itemFont, Brushes.Black, TableRectangle.Left, TableRectangle.Top + TableRectangle.Height - 22)
