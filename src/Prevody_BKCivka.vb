@@ -558,7 +558,7 @@ Public Class Prevody_BKCivka
 
         GroupBox102.Height = Button120.Top + Button120.Height + 10
         GroupBox103.Top = GroupBox102.Top + GroupBox102.Height + 5
-        GroupBox3.Height = InputBox104.Top + InputBox104.Height + 10
+        GroupBox103.Height = InputBox104.Top + InputBox104.Height + 10
         PictureBox101.Location = New Point(Button141.Left + Button141.Width + 30, ((GroupBox102.Height - PictureBox101.Height) / 2) + GroupBox102.Top)
         Panel102.Width = PictureBox101.Left + PictureBox101.Width + 30
         Panel102.Height = GroupBox103.Top + GroupBox103.Height + 5
@@ -670,6 +670,7 @@ Public Class Prevody_BKCivka
         ' A rule 3 units wide, 5 units under the icon, closes the header. The body starts 30 units
         ' below the icon.
         e.Graphics.DrawLine(Pero, Rectikol.Left, Rectikol.Top + ModulIcon.Height + 5, Rectikol.Width + Rectikol.Left, Rectikol.Top + ModulIcon.Height + 5)
+        Pero.Dispose()
         '***************************************
         'vypis textu
         Y = Rectikol.Top + ModulIcon.Height + 30
@@ -737,6 +738,7 @@ Public Class Prevody_BKCivka
         'vysek ****** 
         Pero = New Pen(Color.Black, 1)
         e.Graphics.DrawLine(Pero, Rectikol.Left, Rectikol.Top + Rectikol.Height - 28, Rectikol.Width + Rectikol.Left, Rectikol.Top + Rectikol.Height - 28)
+        Pero.Dispose()
 
         Sv = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, Rectikol.Width)
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, Rectikol.Left, Rectikol.Top + Rectikol.Height - 22)
@@ -793,12 +795,16 @@ Public Class Prevody_BKCivka
             ' The other bands use x 89/100, 104/112 and 120/124, so any change to the picture must
             ' keep all four in step.
             graphiceObject.FillRectangle(FillSolidBrush, 73, 9, 7, 32)
+            FillSolidBrush.Dispose()
+            graphiceObject.Dispose()
             Me.Invalidate()
         Else
             Dim graphiceObject As Graphics
             graphiceObject = GetGRaphicsObject()
             Dim FillSolidBrush As New SolidBrush(Fill101)
             graphiceObject.FillRectangle(FillSolidBrush, 88, 9, 7, 32)
+            FillSolidBrush.Dispose()
+            graphiceObject.Dispose()
             Me.Invalidate()
         End If
         ' Vypocet runs after every band change, so results update even while other bands are still
@@ -811,12 +817,16 @@ Public Class Prevody_BKCivka
             graphiceObject = GetGRaphicsObject()
             Dim FillSolidBrush As New SolidBrush(Fill02)
             graphiceObject.FillRectangle(FillSolidBrush, 89, 9, 7, 32)
+            FillSolidBrush.Dispose()
+            graphiceObject.Dispose()
             Me.Invalidate()
         Else
             Dim graphiceObject As Graphics
             graphiceObject = GetGRaphicsObject()
             Dim FillSolidBrush As New SolidBrush(Fill102)
             graphiceObject.FillRectangle(FillSolidBrush, 100, 9, 7, 32)
+            FillSolidBrush.Dispose()
+            graphiceObject.Dispose()
             Me.Invalidate()
         End If
         Vypocet()
@@ -829,6 +839,8 @@ Public Class Prevody_BKCivka
         ' Draws a 14 pixel silver strip at x 69 once at load. Because StartModul is still True, it
         ' always lands on PictureBox101. Unlike the other band methods, it does not recalculate.
         graphiceObject.FillRectangle(FillSolidBrush, 69, 9, 14, 32)
+        FillSolidBrush.Dispose()
+        graphiceObject.Dispose()
         Me.Invalidate()
     End Sub
     Private Sub Ctvrty()
@@ -837,12 +849,16 @@ Public Class Prevody_BKCivka
             graphiceObject = GetGRaphicsObject()
             Dim FillSolidBrush As New SolidBrush(Fill04)
             graphiceObject.FillRectangle(FillSolidBrush, 104, 9, 7, 32)
+            FillSolidBrush.Dispose()
+            graphiceObject.Dispose()
             Me.Invalidate()
         Else
             Dim graphiceObject As Graphics
             graphiceObject = GetGRaphicsObject()
             Dim FillSolidBrush As New SolidBrush(Fill104)
             graphiceObject.FillRectangle(FillSolidBrush, 112, 9, 7, 32)
+            FillSolidBrush.Dispose()
+            graphiceObject.Dispose()
             Me.Invalidate()
         End If
         Vypocet()
@@ -853,12 +869,16 @@ Public Class Prevody_BKCivka
             graphiceObject = GetGRaphicsObject()
             Dim FillSolidBrush As New SolidBrush(Fill05)
             graphiceObject.FillRectangle(FillSolidBrush, 120, 9, 7, 32)
+            FillSolidBrush.Dispose()
+            graphiceObject.Dispose()
             Me.Invalidate()
         Else
             Dim graphiceObject As Graphics
             graphiceObject = GetGRaphicsObject()
             Dim FillSolidBrush As New SolidBrush(Fill105)
             graphiceObject.FillRectangle(FillSolidBrush, 124, 9, 7, 32)
+            FillSolidBrush.Dispose()
+            graphiceObject.Dispose()
             Me.Invalidate()
         End If
         Vypocet()
