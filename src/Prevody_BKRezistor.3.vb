@@ -188,10 +188,12 @@ Partial Public Class Prevody_BKRezistor
             e.Graphics.DrawString(InputBox104.Popis.Text & ":   " & InputBox104.Vysledek.Text & " " & InputBox104.Jednotka.Text, itemFont, Brushes.Black, X2, Y)
         End If
 
+        myPen.Dispose()
         myPen = New System.Drawing.Pen(Drawing.Color.Black, 1)
         ' The footer rule sits 28 units above the bottom margin, and the footer text starts 22
         ' units above it, below the rule.
         e.Graphics.DrawLine(myPen, MarginBounds.Left, MarginBounds.Top + MarginBounds.Height - 28, MarginBounds.Width + MarginBounds.Left, MarginBounds.Top + MarginBounds.Height - 28)
+        myPen.Dispose()
         Dim sData As SizeF = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, MarginBounds.Width)
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, MarginBounds.Left, MarginBounds.Top + MarginBounds.Height - 22)
         sData = e.Graphics.MeasureString(My.Application.Info.Copyright, itemFont, MarginBounds.Width)
@@ -239,6 +241,8 @@ Partial Public Class Prevody_BKRezistor
             ' Bands are 7 px wide and 32 px tall from y 9. Slots sit at x 69, 80, 92, 104 and 124,
             ' and the wider gap before 124 sets the tolerance band apart.
             G.FillRectangle(myBrush, 69, 9, 7, 32)
+            myBrush.Dispose()
+            G.Dispose()
             Invalidate()
         Else
             Dim G As Graphics
@@ -246,6 +250,8 @@ Partial Public Class Prevody_BKRezistor
             G = GetGRaphicsObject()
             myBrush = New SolidBrush(Fill101)
             G.FillRectangle(myBrush, 69, 9, 7, 32)
+            myBrush.Dispose()
+            G.Dispose()
             Invalidate()
         End If
         Vypocet()
@@ -258,6 +264,8 @@ Partial Public Class Prevody_BKRezistor
             G = GetGRaphicsObject()
             myBrush = New SolidBrush(Fill02)
             G.FillRectangle(myBrush, 80, 9, 7, 32)
+            myBrush.Dispose()
+            G.Dispose()
             Invalidate()
         Else
             Dim G As Graphics
@@ -265,6 +273,8 @@ Partial Public Class Prevody_BKRezistor
             G = GetGRaphicsObject()
             myBrush = New SolidBrush(Fill102)
             G.FillRectangle(myBrush, 80, 9, 7, 32)
+            myBrush.Dispose()
+            G.Dispose()
             Invalidate()
         End If
         Vypocet()
@@ -280,6 +290,8 @@ Partial Public Class Prevody_BKRezistor
         G = GetGRaphicsObject()
         myBrush = New SolidBrush(Fill03)
         G.FillRectangle(myBrush, 92, 9, 7, 32)
+        myBrush.Dispose()
+        G.Dispose()
         Invalidate()
         Vypocet()
     End Sub
@@ -291,6 +303,8 @@ Partial Public Class Prevody_BKRezistor
             G = GetGRaphicsObject()
             myBrush = New SolidBrush(Fill04)
             G.FillRectangle(myBrush, 104, 9, 7, 32)
+            myBrush.Dispose()
+            G.Dispose()
             Invalidate()
         Else
             Dim G As Graphics
@@ -300,6 +314,8 @@ Partial Public Class Prevody_BKRezistor
             ' On the four-band tab the multiplier is the third band, so it is painted in the slot
             ' at x 92 that the five-band tab uses for its third digit, not at 104.
             G.FillRectangle(myBrush, 92, 9, 7, 32)
+            myBrush.Dispose()
+            G.Dispose()
             Invalidate()
         End If
         Vypocet()
@@ -312,6 +328,8 @@ Partial Public Class Prevody_BKRezistor
             G = GetGRaphicsObject()
             myBrush = New SolidBrush(Fill05)
             G.FillRectangle(myBrush, 124, 9, 7, 32)
+            myBrush.Dispose()
+            G.Dispose()
             Invalidate()
         Else
             Dim G As Graphics
@@ -319,6 +337,8 @@ Partial Public Class Prevody_BKRezistor
             G = GetGRaphicsObject()
             myBrush = New SolidBrush(Fill105)
             G.FillRectangle(myBrush, 124, 9, 7, 32)
+            myBrush.Dispose()
+            G.Dispose()
             Invalidate()
         End If
         Vypocet()
