@@ -308,6 +308,7 @@ Public Class Prevody_BKTantal
         Dim arrowheadPen As Pen = New Pen(Color.Black, 3)
         ' The 3-wide rule runs 5 below the icon across the full margin width.
         e.Graphics.DrawLine(arrowheadPen, marginBounds.Left, marginBounds.Top + ModulIcon.Height + 5, marginBounds.Width + marginBounds.Left, marginBounds.Top + ModulIcon.Height + 5)
+        arrowheadPen.Dispose()
 
         Y = marginBounds.Top + ModulIcon.Height + 30
 
@@ -345,6 +346,7 @@ Public Class Prevody_BKTantal
         ' The footer rule sits 28 above the bottom margin and the footer text 22 above it, both
         ' inside the margin bounds.
         e.Graphics.DrawLine(FooterLine, marginBounds.Left, marginBounds.Top + marginBounds.Height - 28, marginBounds.Width + marginBounds.Left, marginBounds.Top + marginBounds.Height - 28)
+        FooterLine.Dispose()
 
         Dim LineSize = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, marginBounds.Width)
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, marginBounds.Left, marginBounds.Top + marginBounds.Height - 22)
@@ -377,6 +379,7 @@ Public Class Prevody_BKTantal
         Dim g As Graphics = GetGRaphicsObject()
         Dim backBrush As SolidBrush = New SolidBrush(FillTolerance)
         g.FillEllipse(backBrush, 33, 1, 34, 13)
+        backBrush.Dispose() : g.Dispose()
         Me.Invalidate()
         Vypocet()
     End Sub
@@ -384,6 +387,7 @@ Public Class Prevody_BKTantal
         Dim g As Graphics = GetGRaphicsObject()
         Dim backBrush As SolidBrush = New SolidBrush(FillHodnota)
         g.FillPie(backBrush, 19, 2, 61, 36, 0, -180)
+        backBrush.Dispose() : g.Dispose()
         Me.Invalidate()
         ' The value pie's upper half overlaps the tolerance ellipse, so the tolerance mark is
         ' repainted on top after every value change. Before a tolerance colour is picked
@@ -400,6 +404,7 @@ Public Class Prevody_BKTantal
         Dim g As Graphics = GetGRaphicsObject()
         Dim backBrush As SolidBrush = New SolidBrush(FillNasobek)
         g.FillEllipse(backBrush, 40, 28, 20, 20)
+        backBrush.Dispose() : g.Dispose()
         Me.Invalidate()
         Vypocet()
     End Sub
@@ -407,6 +412,7 @@ Public Class Prevody_BKTantal
         Dim g As Graphics = GetGRaphicsObject()
         Dim backBrush As SolidBrush = New SolidBrush(FillNapeti)
         g.FillPie(backBrush, 19, 38, 61, 36, 0, 180)
+        backBrush.Dispose() : g.Dispose()
         Me.Invalidate()
         Vypocet()
     End Sub
