@@ -260,10 +260,12 @@ Public Class Prevody_BKTesla
 
         End Select
 
+        p.Dispose()
         p = New Pen(Drawing.Color.Black, 1)
         ' Footer rule sits 28 units above the bottom margin. The footer text goes 22 units above
         ' it, below the rule.
         e.Graphics.DrawLine(p, R1.Left, R1.Top + R1.Height - 28, R1.Width + R1.Left, R1.Top + R1.Height - 28)
+        p.Dispose()
 
         Dim SF As SizeF = e.Graphics.MeasureString(AppProductName & " " & AppVerze, ItemFont, R1.Width)
         e.Graphics.DrawString(AppProductName & " " & AppVerze, ItemFont, Brushes.Black, R1.Left, CSng(R1.Top + R1.Height - 22))
@@ -297,6 +299,8 @@ Public Class Prevody_BKTesla
         Graphic = GetGRaphicsObject()
         Dim myBrush As New SolidBrush(FillDielektrikum)
         Graphic.FillEllipse(myBrush, 33, 2, 34, 13)
+        myBrush.Dispose()
+        Graphic.Dispose()
         Me.Invalidate()
     End Sub
 
@@ -309,6 +313,8 @@ Public Class Prevody_BKTesla
         Graphic = GetGRaphicsObject()
         Dim myBrush As New SolidBrush(FillKapacita)
         Graphic.FillEllipse(myBrush, 40, 28, 20, 20)
+        myBrush.Dispose()
+        Graphic.Dispose()
         Me.Invalidate()
     End Sub
 
