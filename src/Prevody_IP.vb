@@ -227,6 +227,7 @@ Public Class Prevody_IP
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Static n As Integer
         Static p As Integer
+        If itm = 0 Then p = 0
 
         With e.MarginBounds
 
@@ -261,17 +262,18 @@ Public Class Prevody_IP
 
 
                 Dim tHeight As Integer = CInt(pageHeight / itemFont.Height) 'Pocet mozny radek
-                Dim tRectPos As New RectangleF(X2, Y, X3, pageHeight)
+                Dim tRectPos As New RectangleF(X2, Y, X3, .Top + .Height - 28 - Y)
 
                 Dim objWordWrapFormat As New StringFormat(StringFormatFlags.LineLimit)
                 Dim numLinesFilled As Integer
                 Dim numCharsFilled As Integer
 
                 ' Mid is 1-based, so p + 1 starts just after the printed characters. LineLimit
-                ' lays out only whole lines that fit inside a box X3 wide and pageHeight high.
+                ' lays out only whole lines that fit inside a box X3 wide that ends above the footer rule.
                 ' numCharsFilled counts the characters that fit in that box.
-                e.Graphics.MeasureString(Mid(TextBox1.Text, p + 1), itemFont, New SizeF(X3, pageHeight), objWordWrapFormat, numCharsFilled, numLinesFilled)
+                e.Graphics.MeasureString(Mid(TextBox1.Text, p + 1), itemFont, tRectPos.Size, objWordWrapFormat, numCharsFilled, numLinesFilled)
                 e.Graphics.DrawString(Mid(TextBox1.Text, p + 1), itemFont, Brushes.Black, tRectPos, objWordWrapFormat)
+                objWordWrapFormat.Dispose()
 
                 ' p is reset to 0 once the whole text has been drawn.
                 p += numCharsFilled
@@ -284,6 +286,7 @@ Public Class Prevody_IP
             End If
 
             'Cara
+            tPen.Dispose()
             tPen = New Pen(Color.Black, 1)
             ' The footer rule sits 28 above the bottom of the margin bounds. The footer text sits
             ' 22 above it, below the rule.
@@ -300,7 +303,8 @@ Public Class Prevody_IP
             'Cislo stranky
             itm += 1
 
-            e.HasMorePages = False
+            If TabControl1.SelectedTab.Name <> "TabPage1" Then e.HasMorePages = False
+            tPen.Dispose()
 
         End With
 
