@@ -247,10 +247,12 @@ Public Class Prevody_Prumer
                 e.Graphics.DrawString(InputBox2.Popis.Text & ":   " & InputBox2.Vysledek.Text & " " & InputBox2.Jednotka.Text, itemFont, Brushes.Black, X2, Y)
             End If
             '-------------------------------------------------
+            pb.Dispose()
             pb = New Pen(Drawing.Color.Black, 1)
             ' The footer rule sits 28 units above the bottom margin edge and the footer text 22
             ' units above it.
             e.Graphics.DrawLine(pb, .Left, .Top + .Height - 28, .Width + .Left, .Top + .Height - 28)
+            pb.Dispose()
             Dim sz As SizeF = e.Graphics.MeasureString(AppProductName & " " & AppVerze, Me.itemFont, .Width)
             e.Graphics.DrawString(AppProductName & " " & AppVerze, Me.itemFont, Brushes.Black, .Left, .Top + .Height - 22)
             sz = e.Graphics.MeasureString(My.Application.Info.Copyright, Me.itemFont, .Width)
