@@ -382,13 +382,13 @@ Public Class Prevody_Teplota
         '=======================================================
         'vycenterování zatržítka
         '=======================================================
-        If ((CheckBox1.Width >= CheckBox2.Width) Or (CheckBox1.Width >= CheckBox3.Width)) Then
+        If ((CheckBox1.Width >= CheckBox2.Width) And (CheckBox1.Width >= CheckBox3.Width)) Then
             ' AutoSize widths follow the translated texts. The second column (CheckBox4,
             ' CheckBox5) is therefore placed 30 px past a first-column box only after the texts
             ' are loaded.
             CheckBox4.Left = CheckBox1.Left + CheckBox1.Width + 30
             CheckBox5.Left = CheckBox4.Left
-        ElseIf (CheckBox2.Width >= CheckBox1.Width) Or (CheckBox2.Width >= CheckBox3.Width) Then
+        ElseIf (CheckBox2.Width >= CheckBox1.Width) And (CheckBox2.Width >= CheckBox3.Width) Then
             CheckBox4.Left = CheckBox2.Left + CheckBox2.Width + 30
             CheckBox5.Left = CheckBox4.Left
         Else
@@ -550,10 +550,12 @@ Public Class Prevody_Teplota
             itemFont, Brushes.Black, X2, Y)
 
         End If
+        p.Dispose()
         p = New Pen(Color.Black, 1)
         ' The footer rule sits 28 units above the bottom margin and its text 22 units above, both
         ' inside the margin bounds.
         e.Graphics.DrawLine(p, rm.Left, rm.Top + rm.Height - 28, rm.Width + rm.Left, rm.Top + rm.Height - 28)
+        p.Dispose()
         Dim TextSize As SizeF = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, rm.Width)
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, rm.Left, rm.Top + rm.Height - 22)
         TextSize = e.Graphics.MeasureString(My.Application.Info.Copyright, itemFont, rm.Width)
