@@ -311,7 +311,8 @@ Public Class Tabulky_Diody
             'move down                       
             Y = Y + 20
 
-            mPen = New Pen(Color.Black, 1)
+            mPen.Dispose()
+            mPen = Pens.Black
             ' On this tab the rule ends at X0 + W1 + W2 - 2 * Korekce. For example, a margin of 50
             ' and widths of 150 give 330.
             e.Graphics.DrawLine(mPen, bounds.Left, Y, X0 + W1 + W2 - 2 * Korekce, Y)
@@ -343,7 +344,7 @@ Public Class Tabulky_Diody
                     ' Reached once Y passes 90 % of pageHeight + bounds.Top. For example,
                     ' pageHeight 1000 and top 100 break at 990. The footer matches the one on the
                     ' last page.
-                    mPen = New Pen(Color.Black, 1)
+                    mPen = Pens.Black
                     e.Graphics.DrawLine(mPen, bounds.Left, bounds.Top + bounds.Height - 28, bounds.Width + bounds.Left, bounds.Top + bounds.Height - 28)
                     pageSize = e.Graphics.MeasureString(AppProductName & " " & AppVerze, Me.itemFont, bounds.Width)
                     e.Graphics.DrawString(AppProductName & " " & AppVerze, Me.itemFont, Brushes.Black, bounds.Left, bounds.Top + bounds.Height - 22)
@@ -380,7 +381,8 @@ Public Class Tabulky_Diody
             'move down                       
             Y = Y + 20
 
-            mPen = New Pen(Color.Black, 1)
+            mPen.Dispose()
+            mPen = Pens.Black
             ' On this tab the rules are shortened by one Korekce only.
             e.Graphics.DrawLine(mPen, bounds.Left, Y, X0 + W1 + W2 - Korekce, Y)
             'move down                       
@@ -406,7 +408,7 @@ Public Class Tabulky_Diody
                     e.HasMorePages = True
                     'reset x-position
                     X1 = PrintDocument1.DefaultPageSettings.Margins.Left
-                    mPen = New Pen(Color.Black, 1)
+                    mPen = Pens.Black
                     e.Graphics.DrawLine(mPen, bounds.Left, bounds.Top + bounds.Height - 28, bounds.Width + bounds.Left, bounds.Top + bounds.Height - 28)
                     pageSize = e.Graphics.MeasureString(AppProductName & " " & AppVerze, Me.itemFont, bounds.Width)
                     e.Graphics.DrawString(AppProductName & " " & AppVerze, Me.itemFont, Brushes.Black, bounds.Left, bounds.Top + bounds.Height - 22)
@@ -437,7 +439,8 @@ Public Class Tabulky_Diody
             'move down                       
             Y = Y + 20
 
-            mPen = New Pen(Color.Black, 1)
+            mPen.Dispose()
+            mPen = Pens.Black
             ' On this tab the rules run 3 * Korekce (30 units) past W1 + W2.
             e.Graphics.DrawLine(mPen, bounds.Left, Y, X0 + W1 + W2 + 3 * Korekce, Y)
             'move down                       
@@ -463,7 +466,7 @@ Public Class Tabulky_Diody
                     e.HasMorePages = True
                     'reset x-position
                     X1 = PrintDocument1.DefaultPageSettings.Margins.Left
-                    mPen = New Pen(Color.Black, 1)
+                    mPen = Pens.Black
                     e.Graphics.DrawLine(mPen, bounds.Left, bounds.Top + bounds.Height - 28, bounds.Width + bounds.Left, bounds.Top + bounds.Height - 28)
                     pageSize = e.Graphics.MeasureString(AppProductName & " " & AppVerze, Me.itemFont, bounds.Width)
                     e.Graphics.DrawString(AppProductName & " " & AppVerze, Me.itemFont, Brushes.Black, bounds.Left, bounds.Top + bounds.Height - 22)
@@ -487,6 +490,7 @@ Public Class Tabulky_Diody
         End If
         ' Reached once every row of the selected tab is printed, or when no tab name matched. This
         ' ends the document.
+        mPen.Dispose()
         e.HasMorePages = False
     End Sub
 
