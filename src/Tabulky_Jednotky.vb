@@ -378,6 +378,7 @@ Public Class Tabulky_Jednotky
                 ' Thin rule under the headings, ending at the right edge of the last printed
                 ' column minus Korekce.
                 Y = Y + 20
+                pen.Dispose()
                 pen = New Pen(Drawing.Color.Black, 1)
                 If MaxColums = 1 Then
                     .DrawLine(pen, bounds.Left, Y, X0 + W1 - Korekce, Y)
@@ -429,8 +430,10 @@ Public Class Tabulky_Jednotky
                         ' The heading loop advanced X1, so it goes back to the left margin for the
                         ' next page's headings.
                         X1 = PrintDocument1.DefaultPageSettings.Margins.Left
+                        pen.Dispose()
                         pen = New Pen(Drawing.Color.Black, 1)
                         .DrawLine(pen, bounds.Left, bounds.Top + bounds.Height - 28, bounds.Width + bounds.Left, bounds.Top + bounds.Height - 28)
+                        pen.Dispose()
 
                         Dim stringSize As SizeF = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, bounds.Width)
                         .DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, bounds.Left, bounds.Top + bounds.Height - 22)
@@ -446,6 +449,7 @@ Public Class Tabulky_Jednotky
                 End While
 
                 ' Footer for the last page, drawn after the final row.
+                pen.Dispose()
                 pen = New Pen(Drawing.Color.Black, 1)
                 .DrawLine(pen, bounds.Left, bounds.Top + bounds.Height - 28, bounds.Width + bounds.Left, bounds.Top + bounds.Height - 28)
                 Dim stringSize2 As SizeF = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, bounds.Width)
@@ -454,6 +458,7 @@ Public Class Tabulky_Jednotky
                 .DrawString(My.Application.Info.Copyright, itemFont, Brushes.Black, bounds.Width + bounds.Left - stringSize2.Width, bounds.Top + bounds.Height - 22)
                 itm = itm + 1
             End If
+            pen.Dispose()
         End With
         ' Reached only when all rows are printed or another tab is selected, which ends the job.
         e.HasMorePages = False
