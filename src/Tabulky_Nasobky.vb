@@ -86,7 +86,7 @@ Public Class Tabulky_Nasobky
             .Items.Add("")
             .Items(0).SubItems.Add("a")
             .Items(0).SubItems.Add(Translate(Path & "Row0002", "atto"))
-            .Items(0).SubItems.Add(Translate(Path & "Row0003", "kvadriliontina"))
+            .Items(0).SubItems.Add(Translate(Path & "Row0003", "triliontina"))
             ' A fixed literal with a comma as decimal separator, not formatted by the current
             ' culture.
             .Items(0).SubItems.Add("0,000000000000000001")
@@ -94,7 +94,7 @@ Public Class Tabulky_Nasobky
             .Items.Add("")
             .Items(1).SubItems.Add("f")
             .Items(1).SubItems.Add(Translate(Path & "Row0102", "femto"))
-            .Items(1).SubItems.Add(Translate(Path & "Row0103", "triliontina"))
+            .Items(1).SubItems.Add(Translate(Path & "Row0103", "biliardtina"))
             .Items(1).SubItems.Add("0,000000000000001")
 
             .Items.Add("")
@@ -147,14 +147,14 @@ Public Class Tabulky_Nasobky
 
             .Items.Add("")
             .Items(10).SubItems.Add("P")
-            .Items(10).SubItems.Add(Translate(Path & "Row1002", "Penta"))
-            .Items(10).SubItems.Add(Translate(Path & "Row1003", "triliontý násobek"))
+            .Items(10).SubItems.Add(Translate(Path & "Row1002", "Peta"))
+            .Items(10).SubItems.Add(Translate(Path & "Row1003", "biliardový násobek"))
             .Items(10).SubItems.Add("1000000000000000")
 
             .Items.Add("")
             .Items(11).SubItems.Add("E")
             .Items(11).SubItems.Add(Translate(Path & "Row1102", "Exa"))
-            .Items(11).SubItems.Add(Translate(Path & "Row1103", "kvadriliontý násobek"))
+            .Items(11).SubItems.Add(Translate(Path & "Row1103", "triliontý násobek"))
             .Items(11).SubItems.Add("1000000000000000000")
 
             ' Width 0 hides the first and last columns. -2 sizes a column to fit its header and
@@ -324,6 +324,7 @@ Public Class Tabulky_Nasobky
 
                 Y += 20
 
+                myP.Dispose()
                 myP = New Pen(Color.Black, 1)
 
                 If MaxColums = 1 Then
@@ -391,6 +392,7 @@ Public Class Tabulky_Nasobky
                         ' The header loop advanced X1, so it is reset for the next page's headers.
                         X1 = PrintDocument1.DefaultPageSettings.Margins.Left
 
+                        myP.Dispose()
                         myP = New Pen(Color.Black, 1)
                         ' The footer is also drawn after the loop. Keep both copies the same.
                         e.Graphics.DrawLine(myP, .Left, .Top + .Height - 28, .Width + .Left, .Top + .Height - 28)
@@ -403,6 +405,7 @@ Public Class Tabulky_Nasobky
                         rozmit = e.Graphics.MeasureString(My.Application.Info.Copyright, itemFont, .Width)
                         e.Graphics.DrawString(My.Application.Info.Copyright, itemFont, Brushes.Black, (.Width + .Left) - rozmit.Width, .Top + .Height - 22)
 
+                        myP.Dispose()
                         itm += 1
                         ' Leaving here skips the final assignment, so HasMorePages stays True and
                         ' another page is requested.
@@ -413,6 +416,7 @@ Public Class Tabulky_Nasobky
 
                 End While
 
+                myP.Dispose()
                 myP = New Pen(Color.Black, 1)
                 e.Graphics.DrawLine(myP, .Left, .Top + .Height - 28, .Width + .Left, .Top + .Height - 28)
 
@@ -427,6 +431,8 @@ Public Class Tabulky_Nasobky
                 itm += 1
 
             End If
+
+            myP.Dispose()
 
         End With
 

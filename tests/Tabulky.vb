@@ -19,6 +19,13 @@ Public Class Tabulky
     End Sub
 
     <Fact>
+    Public Sub Nasobky_maji_spravne_nazvy_predpon()
+        Dim f As Tabulky_Nasobky = Otevri("Node055")
+        Assert.Equal("triliontina", f.ListView1.Items(0).SubItems(3).Text)
+        Assert.Equal("Peta|biliardový násobek", f.ListView1.Items(10).SubItems(2).Text & "|" & f.ListView1.Items(10).SubItems(3).Text)
+    End Sub
+
+    <Fact>
     Public Sub Diody_si_pamatuji_zvolenou_zalozku()
         Dim f As Tabulky_Diody = Otevri("Node008")
         f.TabControl1.SelectTab(2)
