@@ -197,6 +197,7 @@ Public Class Tabulky_Pojistky
                     Next
                     Y += 20 'Výška písma
 
+                    Pen.Dispose()
                     Pen = New Pen(Color.Black, 1)
                     ' X1 was advanced by the header loop and is set back to the left margin before
                     ' it is used for the rule lengths.
@@ -249,6 +250,7 @@ Public Class Tabulky_Pojistky
 
                             X1 = PrintDocument1.DefaultPageSettings.Margins.Left
 
+                            Pen.Dispose()
                             Pen = New Pen(Color.Black, 1)
                             .Graphics.DrawLine(Pen, marginBounds.Left, marginBounds.Top + marginBounds.Height - 28, _
                                                 marginBounds.Width + marginBounds.Left, marginBounds.Top + marginBounds.Height - 28)
@@ -261,11 +263,13 @@ Public Class Tabulky_Pojistky
                             ' The current row is already drawn, so the cursor moves past it before
                             ' leaving. Exit Sub also skips the HasMorePages = False at the end.
                             itm += 1
+                            Pen.Dispose()
                             Exit Sub
                         End If
                         itm += 1
                     End While
 
+                    Pen.Dispose()
                     Pen = New Pen(Color.Black, 1)
                     .Graphics.DrawLine(Pen, marginBounds.Left, marginBounds.Top + marginBounds.Height - 28, _
                                         marginBounds.Width + marginBounds.Left, marginBounds.Top + marginBounds.Height - 28)
@@ -276,6 +280,7 @@ Public Class Tabulky_Pojistky
                     .Graphics.DrawString(My.Application.Info.Copyright, itemFont, Brushes.Black, marginBounds.Width + marginBounds.Left - tSize.Width, marginBounds.Top + marginBounds.Height - 22)
                     itm += 1
             End Select
+            Pen.Dispose()
             .HasMorePages = False
         End With
     End Sub
