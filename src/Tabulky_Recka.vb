@@ -301,6 +301,7 @@ Public Class Tabulky_Recka
 
             pen = New Pen(Color.Black, 3)
             e.Graphics.DrawLine(pen, .Left, .Top + ModulIcon.Height + 5, .Width + .Left, .Top + ModulIcon.Height + 5)
+            pen.Dispose()
 
             ' The table starts 30 below the icon. With a top margin of 100 and a 40-high icon, the
             ' first header row is at Y = 170.
@@ -352,6 +353,7 @@ Public Class Tabulky_Recka
                         e.Graphics.DrawLine(pen, .Left, Y, X0 + W1 + W2 + W3 - Korekce, Y)
                     End If
 
+                    pen.Dispose()
                     Y += 10
                     ' Print Items
                     While itm < ListView1.Items.Count
@@ -393,6 +395,7 @@ Public Class Tabulky_Recka
                             X1 = PrintDocument1.DefaultPageSettings.Margins.Left
                             pen = New Pen(Color.Black, 1)
                             e.Graphics.DrawLine(pen, .Left, .Top + .Height - 28, .Width + .Left, .Top + .Height - 28)
+                            pen.Dispose()
                             size = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, .Width)
                             e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, .Left, .Top + .Height - 22)
                             size = e.Graphics.MeasureString(My.Application.Info.Copyright, itemFont, .Width)
@@ -415,6 +418,7 @@ Public Class Tabulky_Recka
                     ' Draw footer (a line and some text)
                     pen = New Pen(Color.Black, 1)
                     e.Graphics.DrawLine(pen, .Left, .Top + .Height - 28, .Width + .Left, .Top + .Height - 28)
+                    pen.Dispose()
                     size = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, .Width)
                     e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, .Left, .Top + .Height - 22)
                     size = e.Graphics.MeasureString(My.Application.Info.Copyright, itemFont, .Width)
