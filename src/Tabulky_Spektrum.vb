@@ -333,7 +333,7 @@ Public Class Tabulky_Spektrum
             Next
 
             Y += 20
-            p = New Pen(Color.Black, 1)
+            p.Width = 1
 
             'horní čára
             If MaxColums = 1 Then
@@ -393,7 +393,7 @@ Public Class Tabulky_Spektrum
                     ' X1 was moved by the header loop, so it goes back to the left margin before
                     ' the next page draws its headers.
                     X1 = PrintDocument1.DefaultPageSettings.Margins.Left
-                    p = New Pen(Color.Black, 1)
+                    p.Width = 1
                     ' The footer rule sits 28 units above the bottom margin edge, with the text 6
                     ' units below it.
                     e.Graphics.DrawLine(p, pageMars.Left, pageMars.Top + pageMars.Height - 28, pageMars.Width + pageMars.Left, pageMars.Top + pageMars.Height - 28)
@@ -408,13 +408,14 @@ Public Class Tabulky_Spektrum
                     ' The current row is already drawn, so the cursor moves past it before
                     ' leaving, and the next page starts with the following row.
                     itm += 1
+                    p.Dispose()
                     Exit Sub
                 End If
 
                 itm += 1
             End While
 
-            p = New Pen(Color.Black, 1)
+            p.Width = 1
             e.Graphics.DrawLine(p, pageMars.Left, pageMars.Top + pageMars.Height - 28, pageMars.Width + pageMars.Left, pageMars.Top + pageMars.Height - 28)
 
             'Draw program name and copyright at bottom of page
@@ -427,6 +428,7 @@ Public Class Tabulky_Spektrum
         End If
 
         e.HasMorePages = False
+        p.Dispose()
         Exit Sub
     End Sub
 
