@@ -286,6 +286,7 @@ Public Class Tabulky_Stabilizatory
 
         Dim p As New Pen(Color.Black, 3)
         e.Graphics.DrawLine(p, rPrint.Left, rPrint.Top + ModulIcon.Height + 5, rPrint.Width + rPrint.Left, rPrint.Top + ModulIcon.Height + 5)
+        p.Dispose()
         ' The table starts 30 units below the icon, leaving room under the thick rule drawn at
         ' icon height + 5.
         Y = rPrint.Top + ModulIcon.Height + 30
@@ -328,6 +329,7 @@ Public Class Tabulky_Stabilizatory
             ElseIf MaxColums = 6 Then
                 e.Graphics.DrawLine(p, rPrint.Left, Y, X0 + W1 + W2 + W3 + W4 + W5 + W6 - 3 * Korekce, Y)
             End If
+            p.Dispose()
 
             Y += 10
 
@@ -418,6 +420,7 @@ Public Class Tabulky_Stabilizatory
                     ' Footer rule and text sit inside the bottom margin bounds, 28 and 22 units
                     ' above its edge.
                     e.Graphics.DrawLine(pn, rPrint.Left, rPrint.Top + rPrint.Height - 28, rPrint.Width + rPrint.Left, rPrint.Top + rPrint.Height - 28)
+                    pn.Dispose()
 
                     ' Stránky
                     Dim t As Drawing.SizeF
@@ -436,6 +439,7 @@ Public Class Tabulky_Stabilizatory
             ' Paticka            
             Dim pnP As New Pen(Color.Black, 1)
             e.Graphics.DrawLine(pnP, rPrint.Left, rPrint.Top + rPrint.Height - 28, rPrint.Width + rPrint.Left, rPrint.Top + rPrint.Height - 28)
+            pnP.Dispose()
 
             ' Stránky
             Dim tS As Drawing.SizeF
