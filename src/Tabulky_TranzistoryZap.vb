@@ -221,6 +221,7 @@ Public Class Tabulky_TranzistoryZap
             ' print a line
             Dim blackPen As New Pen(Color.Black, 3)
             e.Graphics.DrawLine(blackPen, .Left, .Top + ModulIcon.Height + 5, .Width + .Left, .Top + ModulIcon.Height + 5)
+            blackPen.Dispose()
 
 
             ' The table starts 30 units below the icon. The heading line is drawn 5 units below
@@ -277,6 +278,7 @@ Public Class Tabulky_TranzistoryZap
                 ElseIf (MaxColums = 4) Then
                     e.Graphics.DrawLine(blackPen, .Left, Y, X0 + W1 + W2 + W3 + W4 - Korekce, Y)
                 End If
+                blackPen.Dispose()
 
                 Y = Y + 10
                 While (itm < ListView1.Items.Count)
@@ -323,6 +325,7 @@ Public Class Tabulky_TranzistoryZap
                         ' print a line
                         Dim blackPen1 As New Pen(Color.Black, 1)
                         e.Graphics.DrawLine(blackPen1, .Left, .Top + .Height - 28, .Width + .Left, .Top + .Height - 28)
+                        blackPen1.Dispose()
 
                         Dim size1 As SizeF = e.Graphics.MeasureString(Module1.AppProductName + " " + Module1.AppVerze, itemFont, .Width)
                         e.Graphics.DrawString(Module1.AppProductName + " " + Module1.AppVerze, itemFont, Brushes.Black, .Left, .Top + .Height - 22)
@@ -339,6 +342,7 @@ Public Class Tabulky_TranzistoryZap
 
                 Dim blackPen2 As New Pen(Color.Black, 1)
                 e.Graphics.DrawLine(blackPen2, .Left, .Top + .Height - 28, .Width + .Left, .Top + .Height - 28)
+                blackPen2.Dispose()
 
                 Dim size11 As SizeF = e.Graphics.MeasureString(Module1.AppProductName + " " + Module1.AppVerze, itemFont, .Width)
                 e.Graphics.DrawString(Module1.AppProductName + " " + Module1.AppVerze, itemFont, Brushes.Black, .Left, .Top + .Height - 22)
