@@ -11,8 +11,8 @@ Class TridKombinace
       Dim Prvek As ListViewItem = CType(o1, ListViewItem)
       Dim PorovnavanyPrvek As ListViewItem = CType(o2, ListViewItem)
 
-      If Prvek.ToString().ToUpper() > PorovnavanyPrvek.ToString().ToUpper() Then Return 1
-      If Prvek.ToString().ToUpper() < PorovnavanyPrvek.ToString().ToUpper() Then Return -1
+      If Prvek.Text.ToUpper() > PorovnavanyPrvek.Text.ToUpper() Then Return 1
+      If Prvek.Text.ToUpper() < PorovnavanyPrvek.Text.ToUpper() Then Return -1
       Return 0
    End Function
 End Class
@@ -25,8 +25,8 @@ Class TridRazeni
 
       ' SubItems(0) is the main text, so index 1 is the second column. A row with fewer than two
       ' subitems throws ArgumentOutOfRangeException.
-      If Prvek.SubItems(1).ToString().ToUpper() > PorovnavanyPrvek.SubItems(1).ToString().ToUpper() Then Return 1
-      If Prvek.SubItems(1).ToString().ToUpper() < PorovnavanyPrvek.SubItems(1).ToString().ToUpper() Then Return -1
+      If Prvek.SubItems(1).Text.ToUpper() > PorovnavanyPrvek.SubItems(1).Text.ToUpper() Then Return 1
+      If Prvek.SubItems(1).Text.ToUpper() < PorovnavanyPrvek.SubItems(1).Text.ToUpper() Then Return -1
       Return 0
    End Function
 End Class
@@ -38,8 +38,8 @@ Class TridSkutecnost
       Dim PorovnavanyPrvek As ListViewItem = CType(o2, ListViewItem)
 
       ' Index 2 is the third column, so every row needs at least three subitems.
-      If Prvek.SubItems(2).ToString().ToUpper() > PorovnavanyPrvek.SubItems(2).ToString().ToUpper() Then Return 1
-      If Prvek.SubItems(2).ToString().ToUpper() < PorovnavanyPrvek.SubItems(2).ToString().ToUpper() Then Return -1
+      If Prvek.SubItems(2).Text.ToUpper() > PorovnavanyPrvek.SubItems(2).Text.ToUpper() Then Return 1
+      If Prvek.SubItems(2).Text.ToUpper() < PorovnavanyPrvek.SubItems(2).Text.ToUpper() Then Return -1
       Return 0
    End Function
 End Class
