@@ -558,6 +558,7 @@ Public Class Veliciny_Frekvence
         ' Oddělovací čára
         Dim myPen As New Pen(Drawing.Color.Black, 3)
         e.Graphics.DrawLine(myPen, bounds.Left, bounds.Top + ModulIcon.Height + 5, (bounds.Width) + bounds.Left, bounds.Top + ModulIcon.Height + 5)
+        myPen.Dispose()
 
         ' Vstupní parametry
         Y = bounds.Top + ModulIcon.Height + 30
@@ -576,6 +577,7 @@ Public Class Veliciny_Frekvence
         ' The footer line sits 28 units and its text 22 units above the bottom of the margin
         ' bounds, so both stay inside them.
         e.Graphics.DrawLine(myPen2, bounds.Left, bounds.Top + bounds.Height - 28, (bounds.Width) + bounds.Left, bounds.Top + bounds.Height - 28)
+        myPen2.Dispose()
 
         ' Nadpis programu
         textSize = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, bounds.Width)
