@@ -211,7 +211,7 @@ Partial Public Class Veliciny_Indukce
                 InputBox106.Visible = True
 
                 InputBox106.Popis.Text = RadioButton101.Text
-                InputBox106.Jednotka.Text = "pF"
+                InputBox106.Jednotka.Text = "pH"
 
                 InputBox107.Visible = False
 
@@ -292,7 +292,7 @@ Partial Public Class Veliciny_Indukce
                 End With
 
                 InputBox106.Popis.Text = RadioButton102.Text
-                ' Emptied so the pF unit from mode 1 does not stay on the result label.
+                ' Emptied so the pH unit from mode 1 does not stay on the result label.
                 InputBox106.Jednotka.Text = String.Empty
 
                 InputBox107.Visible = True

@@ -145,6 +145,12 @@ Public Class Veliciny
         ' a zpětně tatáž cívka má zadaných 10 μH
         Dim L As Double = PI ^ 2 * Zavity ^ 2 * 2 ^ 2 * 0.001 / ((Delka / 10) * (1 + 0.45 * (2 / (Delka / 10))))
         Assert.InRange(L, 9.5, 10.5)
+
+        ' vícevrstvá cívka: indukčnost v pH, ne v pF
+        f.TabControl1.SelectTab(1)
+        f.RadioButton102.Checked = True
+        f.RadioButton101.Checked = True
+        Assert.Equal("pH", f.InputBox106.Jednotka.Text)
     End Sub
 
 End Class
