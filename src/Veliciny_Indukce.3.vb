@@ -233,7 +233,7 @@ Partial Public Class Veliciny_Indukce
 
       InputBox106.Visible = True
       InputBox106.Popis.Text = RadioButton101.Text
-      InputBox106.Jednotka.Text = "pF"
+      InputBox106.Jednotka.Text = "pH"
 
       InputBox107.Visible = False
 
