@@ -156,8 +156,8 @@ Partial Public Class Veliciny_Indukce
             Return True
         Else
             Try
-                ' Only values above 2 are rejected here. The hint text gives 0 mm as the minimum.
-                If RN > 2 Then
+                ' Values below 0 or above 2 are rejected here. The hint text gives 0 mm as the minimum.
+                If RN < 0 Or RN > 2 Then
                     StrError = Translate(LangGlobal & "Info01", "Povolená hodnota (Min;Max") & ": 0 mm; 2 mm"
                     Return False
                 End If
