@@ -124,6 +124,7 @@ Partial Public Class Veliciny_Indukce
             Catch ex As Exception
                 ' The arithmetic converts TextBox text implicitly, so text that is not a number in
                 ' the current culture throws InvalidCastException and ends up here.
+                MDIEasyElectro.Cursor = Cursors.Default
                 StandardChyba()
             End Try
 
@@ -245,6 +246,7 @@ Partial Public Class Veliciny_Indukce
                 End If
 
             Catch ex As Exception
+                MDIEasyElectro.Cursor = Cursors.Default
                 StandardChyba()
             End Try
 
@@ -503,6 +505,10 @@ Partial Public Class Veliciny_Indukce
                     End Select
                     ' Inverse of the forward formula, N = √(L·1000/factor). With the forward
                     ' example, L = 250 gives √2500 = 50 turns.
+                    If PokusLcylin = 0 Then
+                        StandardChyba()
+                        Exit Sub
+                    End If
                     VysledekL = Math.Sqrt(Lcylin_solen(0) * 1000 / PokusLcylin)
 
                     InputBox204.Vysledek.Text = Math.Round(VysledekL, 0)
