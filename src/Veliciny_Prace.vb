@@ -754,6 +754,7 @@ Public Class Veliciny_Prace
         ' Nakreslí čáru
         Dim Pero As New Pen(System.Drawing.Color.Black, 3)
         e.Graphics.DrawLine(Pero, X_ByvalObject.Left, X_ByvalObject.Top + ModulIcon.Height + 5, X_ByvalObject.Width + X_ByvalObject.Left, X_ByvalObject.Top + ModulIcon.Height + 5)
+        Pero.Dispose()
         ' Nastaví počátek
         Y = X_ByvalObject.Top + ModulIcon.Height + 30
         'Výtisk
@@ -793,6 +794,7 @@ Public Class Veliciny_Prace
         ' The footer rule sits 28 above the bottom margin, and the footer text is drawn 22 above
         ' it.
         e.Graphics.DrawLine(Pero1, X_ByvalObject.Left, X_ByvalObject.Top + X_ByvalObject.Height - 28, X_ByvalObject.Width + X_ByvalObject.Left, X_ByvalObject.Top + X_ByvalObject.Height - 28)
+        Pero1.Dispose()
         ' Vytisk dolní odstavec
         Dim Velikost As SizeF
         Velikost = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, X_ByvalObject.Width)
