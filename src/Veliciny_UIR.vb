@@ -886,6 +886,7 @@ Public Class Veliciny_UIR
 
         Dim blackPen As Pen = New Pen(Color.Black, 3)
         e.Graphics.DrawLine(blackPen, marginBounds.Left, marginBounds.Top + ModulIcon.Height + 5, marginBounds.Width + marginBounds.Left, marginBounds.Top + ModulIcon.Height + 5)
+        blackPen.Dispose()
         Y = marginBounds.Top + ModulIcon.Height + 30
 
         If TabControl1.SelectedTab.Name = "TabPage1" Then
@@ -919,6 +920,7 @@ Public Class Veliciny_UIR
         End If
         Dim PrintStopenoPen As Pen = New Pen(Color.Black, 1)
         e.Graphics.DrawLine(PrintStopenoPen, marginBounds.Left, marginBounds.Top + marginBounds.Height - 28, marginBounds.Width + marginBounds.Left, marginBounds.Top + marginBounds.Height - 28)
+        PrintStopenoPen.Dispose()
         SpaceSize = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, marginBounds.Width)
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, marginBounds.Left, marginBounds.Top + marginBounds.Height - 22)
         SpaceSize = e.Graphics.MeasureString(My.Application.Info.Copyright, itemFont, marginBounds.Width)
