@@ -318,6 +318,7 @@ Partial Public Class Zapojeni_Delice
         e.Graphics.DrawImage(ModulIcon.Image, imageRect)
         Dim myPen As New Pen(Drawing.Color.Black, 3)
         e.Graphics.DrawLine(myPen, r.Left, r.Top + ModulIcon.Height + 5, r.Width + r.Left, r.Top + ModulIcon.Height + 5)
+        myPen.Dispose()
 
         ' The body starts 30 below the icon, which leaves room under the heading rule drawn at
         ' icon height + 5.
@@ -386,6 +387,7 @@ Partial Public Class Zapojeni_Delice
         ' The footer rule sits 28 above the bottom margin and the footer text 22 above it, inside
         ' the margin bounds.
         e.Graphics.DrawLine(myPen2, r.Left, r.Top + r.Height - 28, r.Width + r.Left, r.Top + r.Height - 28)
+        myPen2.Dispose()
         Dim browserSize As SizeF = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, r.Width)
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, r.Left, r.Top + r.Height - 22)
         Dim yearSize As SizeF = e.Graphics.MeasureString(My.Application.Info.Copyright, itemFont, r.Width)
