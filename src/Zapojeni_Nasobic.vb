@@ -392,10 +392,12 @@ Public Class Zapojeni_Nasobic
             e.Graphics.DrawString((InputBox7.Popis.Text & ":   " & InputBox7.Vysledek.Text & " " & InputBox7.Jednotka.Text), itemFont, Brushes.Black, X2, Y)
         End If
         '-----------------------------------------------------
+        pn.Dispose()
         pn = New Pen(Drawing.Color.Black, 1)
         ' The footer rule sits 28 units above the bottom margin and the footer text 22 above it,
         ' so both stay inside MarginBounds.
         e.Graphics.DrawLine(pn, headerRect.Left, headerRect.Top + headerRect.Height - 28, headerRect.Width + headerRect.Left, headerRect.Top + headerRect.Height - 28)
+        pn.Dispose()
 
         Dim strSize As SizeF = e.Graphics.MeasureString((AppProductName & " " & AppVerze), itemFont, headerRect.Width)
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, System.Drawing.Brushes.Black, headerRect.Left, headerRect.Top + headerRect.Height - 22)
