@@ -37,6 +37,7 @@ Partial Public Class Zapojeni_Rozsahy
         Dim pen As New Pen(Color.Black, 3)
         ' The 3-unit rule is drawn 5 below the icon, across the full margin width.
         e.Graphics.DrawLine(pen, mars.Left, mars.Top + ModulIcon.Height + 5, mars.Width + mars.Left, mars.Top + ModulIcon.Height + 5)
+        pen.Dispose()
 
         ' The body starts 30 below the icon, which leaves room under the rule.
         Y = mars.Top + ModulIcon.Height + 30
@@ -222,7 +223,7 @@ Partial Public Class Zapojeni_Rozsahy
 
             e.Graphics.DrawString(InputBox103.Popis.Text & ":   ", itemFont, Brushes.Black, X2, Y)
             Dim NameLenght1 As New SizeF
-            NameLenght1 = e.Graphics.MeasureString(InputBox3.Popis.Text & ":   ", itemFont, mars.Width)
+            NameLenght1 = e.Graphics.MeasureString(InputBox103.Popis.Text & ":   ", itemFont, mars.Width)
             Dim XText1 As Integer = X2 + NameLenght1.Width + 7
             ' This joins the voltmeter ranges with ", " in the same way as the ammeter list.
             For j = 0 To ListView101.Items.Count - 1
@@ -282,6 +283,7 @@ Partial Public Class Zapojeni_Rozsahy
         ' The footer rule is 28 units above the bottom margin, and its text is 22 units above.
         ' Body content that reaches this band overlaps the footer.
         e.Graphics.DrawLine(pen1, mars.Left, mars.Top + mars.Height - 28, mars.Width + mars.Left, mars.Top + mars.Height - 28)
+        pen1.Dispose()
 
         Dim StrSize As SizeF = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, mars.Width)
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, mars.Left, mars.Top + mars.Height - 22)
