@@ -134,6 +134,11 @@ Partial Public Class Zapojeni_Rozsahy
 
         Me.Cursor = Cursors.WaitCursor
 
+        If ListView1.Items.Count < 1 Then InputBox6.Visible = False : InputBox7.Visible = False
+        If ListView1.Items.Count < 2 Then InputBox8.Visible = False : InputBox9.Visible = False
+        If ListView1.Items.Count < 3 Then InputBox10.Visible = False : InputBox11.Visible = False
+        If ListView1.Items.Count < 4 Then InputBox12.Visible = False : InputBox13.Visible = False
+
         ' The Select runs on the number of items left. It hides the pair at that index and shrinks
         ' the group box to the bottom of the pair below it.
         Select Case ListView1.Items.Count 'Hide rest

@@ -65,6 +65,24 @@ Public Class Zapojeni
         Assert.Equal("100.1 mΩ|99.9 mW", Vysledek(f.InputBox4) & "|" & Vysledek(f.InputBox5))
     End Sub
 
+    ''' <summary>Odebrání dvou ze tří rozsahů najednou skryje řádky obou.</summary>
+    <Fact>
+    Public Sub Odebrani_dvou_rozsahu_skryje_oba_jejich_radky()
+        Otevri("Node044").Close()
+        Dim f As Zapojeni_Rozsahy = Otevri("Node044")
+        f.TabControl1.SelectTab(0)
+        f.InputBox3.JednotkaCombo.SelectedIndex = 2
+        For Each Rozsah As String In {"1", "2", "3"}
+            Zadej(f.InputBox3, Rozsah)
+            f.Pridat1.PerformClick()
+        Next
+        Assert.True(f.InputBox9.Visible)
+        f.ListView1.Items(1).Selected = True
+        f.ListView1.Items(2).Selected = True
+        Klik(f.PicUber1)
+        Assert.Equal({True, False, False}, {f.InputBox5.Visible, f.InputBox7.Visible, f.InputBox9.Visible})
+    End Sub
+
     <Fact>
     Public Sub Mustkovy_usmernovac_12V_s_filtraci()
         Dim f As Zapojeni_Usmernovace = Otevri("Node045")
