@@ -27,6 +27,10 @@ Partial Public Class Zapojeni_Rozsahy
         End If
 
         Cursor = Cursors.WaitCursor
+        If ListView101.Items.Count < 1 Then InputBox106.Visible = False : InputBox107.Visible = False
+        If ListView101.Items.Count < 2 Then InputBox108.Visible = False : InputBox109.Visible = False
+        If ListView101.Items.Count < 3 Then InputBox110.Visible = False : InputBox111.Visible = False
+        If ListView101.Items.Count < 4 Then InputBox112.Visible = False : InputBox113.Visible = False
         ' Each range uses two boxes, so the remaining count n hides boxes 104+2n and 105+2n and
         ' ends the group 10 px below box 103+2n. For example, n = 2 hides 108 and 109 and sizes
         ' the group to 107. With five or more ranges left, no case matches, and the layout and
