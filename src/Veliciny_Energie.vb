@@ -1318,6 +1318,7 @@ Public Class Veliciny_Energie
         ' The 3 px rule sits 5 px below the icon, and the table starts 30 px below the icon.
         e.Graphics.DrawLine(pero, MarginBounds.Left, MarginBounds.Top + ModulIcon.Height + 5, _
         MarginBounds.Width + MarginBounds.Left, MarginBounds.Top + ModulIcon.Height + 5)
+        pero.Dispose()
 
         '------ Tisk tabulky --------------------------------------
 
@@ -1392,6 +1393,7 @@ Public Class Veliciny_Energie
         ' The footer rule is 28 px above the bottom margin, and the footer text is 22 px above it.
         e.Graphics.DrawLine(pero, MarginBounds.Left, MarginBounds.Top + MarginBounds.Height - 28, _
         MarginBounds.Width + MarginBounds.Left, MarginBounds.Top + MarginBounds.Height - 28)
+        pero.Dispose()
 
         'tisk Footer
         Dim pocet As New SizeF 'mereni sirky retezce

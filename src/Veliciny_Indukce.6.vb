@@ -63,6 +63,7 @@ Partial Public Class Veliciny_Indukce
         Dim pero As Pen = New Pen(Color.Black, 3)
         e.Graphics.DrawLine(pero, MarginBounds.Left, MarginBounds.Top + ModulIcon.Height + 5, _
         MarginBounds.Width + MarginBounds.Left, MarginBounds.Top + ModulIcon.Height + 5)
+        pero.Dispose()
         Y = MarginBounds.Top + ModulIcon.Height + 30
 
         'Zadani a vysledek zvolene zalozky: viditelne radky s popisem, hodnotou a jednotkou
@@ -82,6 +83,7 @@ Partial Public Class Veliciny_Indukce
         pero = New Pen(Color.Black, 1)
         e.Graphics.DrawLine(pero, MarginBounds.Left, MarginBounds.Top + MarginBounds.Height - 28, _
         MarginBounds.Width + MarginBounds.Left, MarginBounds.Top + MarginBounds.Height - 28)
+        pero.Dispose()
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, MarginBounds.Left, MarginBounds.Top + MarginBounds.Height - 22)
         Dim pocet As SizeF = e.Graphics.MeasureString(My.Application.Info.Copyright, itemFont, MarginBounds.Width)
         e.Graphics.DrawString(My.Application.Info.Copyright, itemFont, Brushes.Black, MarginBounds.Width + MarginBounds.Left - pocet.Width, MarginBounds.Top + MarginBounds.Height - 22)

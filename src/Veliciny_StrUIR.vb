@@ -815,6 +815,7 @@ Public Class Veliciny_StrUIR
 
             Dim linePen As New Pen(Color.Black, 3)
             e.Graphics.DrawLine(linePen, .Left, .Top + ModulIcon.Height + 5, .Width + .Left, .Top + ModulIcon.Height + 5)
+            linePen.Dispose()
 
             ' The body starts 30 units below the icon. Each section header advances a line plus
             ' 10, and a 20 gap separates input from results.
@@ -882,6 +883,7 @@ Public Class Veliciny_StrUIR
             ' The footer line and text sit 28 and 22 units above the bottom of the margin bounds,
             ' so they stay inside the printable area.
             e.Graphics.DrawLine(linePen2, .Left, .Top + .Height - 28, .Width + .Left, .Top + .Height - 28)
+            linePen2.Dispose()
 
             'Text
             Dim TextSize As SizeF = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, .Width)

@@ -576,6 +576,7 @@ Public Class Veliciny_Utlum
         e.Graphics.DrawImage(ModulIcon.Image, destImageRect)
         Dim MyPen As Pen = New Pen(Color.Black, 3)
         e.Graphics.DrawLine(MyPen, marginBounds.Left, marginBounds.Top + ModulIcon.Height + 5, marginBounds.Width + marginBounds.Left, marginBounds.Top + ModulIcon.Height + 5)
+        MyPen.Dispose()
 
 
         Y = marginBounds.Top + ModulIcon.Height + 30
@@ -604,6 +605,7 @@ Public Class Veliciny_Utlum
 
         Dim MyPen2 As Pen = New Pen(Color.Black, 1)
         e.Graphics.DrawLine(MyPen2, marginBounds.Left, marginBounds.Top + marginBounds.Height - 28, marginBounds.Width + marginBounds.Left, marginBounds.Top + marginBounds.Height - 28)
+        MyPen2.Dispose()
 
         Dim sizF2 As SizeF
         sizF2 = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, marginBounds.Width)

@@ -176,6 +176,7 @@ Partial Public Class Zapojeni_Usmernovace
         Dim pero As Pen = New Pen(Color.Black, 3)
         e.Graphics.DrawLine(pero, MarginBounds.Left, MarginBounds.Top + ModulIcon.Height + 5, _
         MarginBounds.Width + MarginBounds.Left, MarginBounds.Top + ModulIcon.Height + 5)
+        pero.Dispose()
         Y = MarginBounds.Top + ModulIcon.Height + 30
 
         'Zadani s volbami, vysledek
@@ -194,6 +195,7 @@ Partial Public Class Zapojeni_Usmernovace
         pero = New Pen(Color.Black, 1)
         e.Graphics.DrawLine(pero, MarginBounds.Left, MarginBounds.Top + MarginBounds.Height - 28, _
         MarginBounds.Width + MarginBounds.Left, MarginBounds.Top + MarginBounds.Height - 28)
+        pero.Dispose()
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, MarginBounds.Left, MarginBounds.Top + MarginBounds.Height - 22)
 
         itm += 1
