@@ -62,7 +62,7 @@ Partial Public Class MDIEasyElectro
                     ' child form needs its own GeneralIcon with an Image property. The list must
                     ' hold at least one image, or the index 0 lookup fails before the page is
                     ' shown.
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     ' The caption and Label1 both take the node's Text, so renaming a node in the
                     ' tree renames the window and the page heading the next time it is selected,
                     ' with no change here. Every child form needs a Label1.
@@ -108,7 +108,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -127,7 +127,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -146,7 +146,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -165,7 +165,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -184,7 +184,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -203,7 +203,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -222,7 +222,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -241,7 +241,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -260,7 +260,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -279,7 +279,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -298,7 +298,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -317,7 +317,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -336,7 +336,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -357,7 +357,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -376,7 +376,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     ' This is the first page in this handler that shows Tlacitka; the Prevody
@@ -397,7 +397,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -416,7 +416,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -435,7 +435,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -454,7 +454,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -473,7 +473,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -492,7 +492,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -511,7 +511,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -530,7 +530,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -551,7 +551,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -570,7 +570,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -589,7 +589,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -608,7 +608,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -627,7 +627,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -646,7 +646,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -665,7 +665,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -684,7 +684,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -705,7 +705,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -724,7 +724,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -743,7 +743,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -762,7 +762,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -781,7 +781,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -800,7 +800,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -819,7 +819,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -838,7 +838,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -858,7 +858,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -877,7 +877,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -896,7 +896,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -915,7 +915,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -934,7 +934,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -953,7 +953,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -972,7 +972,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -991,7 +991,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -1012,7 +1012,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -1031,7 +1031,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -1052,7 +1052,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = False
@@ -1071,7 +1071,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -1090,7 +1090,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -1109,7 +1109,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -1128,7 +1128,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -1147,7 +1147,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -1166,7 +1166,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
@@ -1185,7 +1185,7 @@ Partial Public Class MDIEasyElectro
                     X.FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     X.Dock = DockStyle.Fill
                     X.AutoScroll = True
-                    X.GeneralIcon.Image = GeneralIcon.Images(CInt(0))
+                    X.GeneralIcon.Image = GeneralIcon.Images(0)
                     X.Text = e.Node.Text
                     X.Label1.Text = e.Node.Text
                     Tlacitka.Visible = True
