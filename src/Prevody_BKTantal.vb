@@ -305,10 +305,10 @@ Public Class Prevody_BKTantal
         Dim HeaderImage As Rectangle = New Rectangle(marginBounds.Left, marginBounds.Top, ModulIcon.Width, ModulIcon.Height)
         e.Graphics.DrawImage(ModulIcon.Image, HeaderImage)
 
-        Dim arrowheadPen As Pen = New Pen(Color.Black, 3)
+        Dim HeaderLine As Pen = New Pen(Color.Black, 3)
         ' The 3-wide rule runs 5 below the icon across the full margin width.
-        e.Graphics.DrawLine(arrowheadPen, marginBounds.Left, marginBounds.Top + ModulIcon.Height + 5, marginBounds.Width + marginBounds.Left, marginBounds.Top + ModulIcon.Height + 5)
-        arrowheadPen.Dispose()
+        e.Graphics.DrawLine(HeaderLine, marginBounds.Left, marginBounds.Top + ModulIcon.Height + 5, marginBounds.Width + marginBounds.Left, marginBounds.Top + ModulIcon.Height + 5)
+        HeaderLine.Dispose()
 
         Y = marginBounds.Top + ModulIcon.Height + 30
 

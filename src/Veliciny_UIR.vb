@@ -918,9 +918,9 @@ Public Class Veliciny_UIR
 
 
         End If
-        Dim PrintStopenoPen As Pen = New Pen(Color.Black, 1)
-        e.Graphics.DrawLine(PrintStopenoPen, marginBounds.Left, marginBounds.Top + marginBounds.Height - 28, marginBounds.Width + marginBounds.Left, marginBounds.Top + marginBounds.Height - 28)
-        PrintStopenoPen.Dispose()
+        Dim FooterLine As Pen = New Pen(Color.Black, 1)
+        e.Graphics.DrawLine(FooterLine, marginBounds.Left, marginBounds.Top + marginBounds.Height - 28, marginBounds.Width + marginBounds.Left, marginBounds.Top + marginBounds.Height - 28)
+        FooterLine.Dispose()
         SpaceSize = e.Graphics.MeasureString(AppProductName & " " & AppVerze, itemFont, marginBounds.Width)
         e.Graphics.DrawString(AppProductName & " " & AppVerze, itemFont, Brushes.Black, marginBounds.Left, marginBounds.Top + marginBounds.Height - 22)
         SpaceSize = e.Graphics.MeasureString(My.Application.Info.Copyright, itemFont, marginBounds.Width)
