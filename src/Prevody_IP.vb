@@ -303,7 +303,6 @@ Public Class Prevody_IP
             'Cislo stranky
             itm += 1
 
-            If TabControl1.SelectedTab.Name <> "TabPage1" Then e.HasMorePages = False
             tPen.Dispose()
 
         End With
