@@ -62,6 +62,7 @@ Public Class Veliciny
         Zadej(f.InputBox2, "10")
         Vypocti()
         Assert.Equal("50 μWs", Vysledek(f.InputBox3))
+        Assert.Matches(New Text.RegularExpressions.Regex(":\s+1 μF\s*$", Text.RegularExpressions.RegexOptions.Multiline), Vytiskni())
     End Sub
 
     <Fact>
@@ -86,11 +87,15 @@ Public Class Veliciny
         Assert.Equal("100 mW", Vysledek(f.InputBox4))
     End Sub
 
-    ''' <summary>Zesílení nemá jednotku: stránka otevřená znovu v tomto režimu ho tak i vytiskne.</summary>
+    ''' <summary>Zesílení nemá jednotku: po přepnutí z úrovně i ve stránce otevřené znovu v tomto režimu se tak i vytiskne.</summary>
     <Fact>
     Public Sub Zesileni_se_tiskne_bez_jednotky()
         Dim f As Veliciny_Utlum = Otevri("Node037")
+        f.CheckBox1.Checked = False
         f.CheckBox3.Checked = False
+        Zadej(f.InputBox1, "10")
+        Vypocti()
+        Assert.Matches(New Text.RegularExpressions.Regex("^Zesílení/zeslabení:\s+10\s*$", Text.RegularExpressions.RegexOptions.Multiline), Vytiskni())
         f.Close()
         f = Otevri("Node037")
         Zadej(f.InputBox1, "10")
